@@ -1,0 +1,3 @@
+Partial Class FamilyDataSet
+
+End Class
