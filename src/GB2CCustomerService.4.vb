@@ -1,9 +1,9 @@
 Imports GBasic
-Imports Torvozo.CRMServices
-Imports Torvozo.Services
+Imports Skidata.CRMServices
+Imports Skidata.Services
 
 Partial Public Class GB2CCustomerService
-    Inherits Torvozo.CRMServices.B2CCustomerService
+    Inherits Skidata.CRMServices.B2CCustomerService
     Private ReadOnly _femaleValue As String
     Private ReadOnly _maleValue As String
     Private _b2cCustomerCardsGridDataSet As B2CCustomerDataSet
@@ -115,11 +115,11 @@ Partial Public Class GB2CCustomerService
         Return cretVal
     End Function
 
-    Private Function GetB2CCustomerFrom(client As GGCLient.GClient) As Torvozo.CRMServices.B2CCustomerView
+    Private Function GetB2CCustomerFrom(client As GGCLient.GClient) As Skidata.CRMServices.B2CCustomerView
         ' A Nothing client gives a Nothing view.
         If client Is Nothing Then Return Nothing
 
-        Dim b2cCustomer As New Torvozo.CRMServices.B2CCustomerView()
+        Dim b2cCustomer As New Skidata.CRMServices.B2CCustomerView()
         With b2cCustomer
             ' Id is set only when the company code or the code is non-empty, and otherwise keeps
             ' its default. B2BCustomerId below is formatted unconditionally.
@@ -292,7 +292,7 @@ Partial Public Class GB2CCustomerService
         End If
         Return Nothing
     End Function
-    Private Function GetGClientFrom(b2cCustomer As Torvozo.CRMServices.B2CCustomerView) As GGCLient.GClient
+    Private Function GetGClientFrom(b2cCustomer As Skidata.CRMServices.B2CCustomerView) As GGCLient.GClient
         ' A Nothing view gives a Nothing client.
         If b2cCustomer Is Nothing Then Return Nothing
 
@@ -358,7 +358,7 @@ Partial Public Class GB2CCustomerService
         Return client
     End Function
 
-    Private Function GetB2CCustomerCardsGridReport(login As Torvozo.Services.LoginView) As CrystalDecisions.CrystalReports.Engine.ReportDocument
+    Private Function GetB2CCustomerCardsGridReport(login As Skidata.Services.LoginView) As CrystalDecisions.CrystalReports.Engine.ReportDocument
         ' With no login, nothing is disposed and the previous report stays alive.
         If login Is Nothing Then Return Nothing
 
@@ -387,7 +387,7 @@ Partial Public Class GB2CCustomerService
         ' erase the icon.
         Using myW As New Drawing.Bitmap(16, 16)
             Using g As Drawing.Graphics = Drawing.Graphics.FromImage(myW)
-                Using myWImg = TorvoZo.Resources.ResourceAccessorNew.MyInstance.GetBitmap("TorvoZo.Resources.Actions.Delete", myW.Width, myW.Height)
+                Using myWImg = SkiData.Resources.ResourceAccessorNew.MyInstance.GetBitmap("SkiData.Resources.Actions.Delete", myW.Width, myW.Height)
                     g.Clear(Drawing.Color.White)
                     g.DrawImageUnscaled(myWImg, 0, 0)
                 End Using
@@ -402,8 +402,8 @@ Partial Public Class GB2CCustomerService
         End Using
         Using myW As New Drawing.Bitmap(16, 16)
             Using g As Drawing.Graphics = Drawing.Graphics.FromImage(myW)
-                Using myWImg = TorvoZo.Resources.ResourceAccessorNew.MyInstance.GetBitmap("TorvoZo.Resources.Actions.Delete", myW.Width, myW.Height)
-                    g.Clear(TorvoZo.Drawing.Colors.SilverGrey)
+                Using myWImg = SkiData.Resources.ResourceAccessorNew.MyInstance.GetBitmap("SkiData.Resources.Actions.Delete", myW.Width, myW.Height)
+                    g.Clear(SkiData.Drawing.Colors.SilverGrey)
                     g.DrawImageUnscaled(myWImg, 0, 0)
                 End Using
             End Using
@@ -415,7 +415,7 @@ Partial Public Class GB2CCustomerService
         End Using
         Using myW As New Drawing.Bitmap(16, 16)
             Using g As Drawing.Graphics = Drawing.Graphics.FromImage(myW)
-                Using myWImg = TorvoZo.Resources.ResourceAccessorNew.MyInstance.GetBitmap("TorvoZo.Resources.Status.Success", myW.Width, myW.Height)
+                Using myWImg = SkiData.Resources.ResourceAccessorNew.MyInstance.GetBitmap("SkiData.Resources.Status.Success", myW.Width, myW.Height)
                     g.Clear(Drawing.Color.White)
                     g.DrawImageUnscaled(myWImg, 0, 0)
                 End Using
@@ -428,8 +428,8 @@ Partial Public Class GB2CCustomerService
         End Using
         Using myW As New Drawing.Bitmap(16, 16)
             Using g As Drawing.Graphics = Drawing.Graphics.FromImage(myW)
-                Using myWImg = TorvoZo.Resources.ResourceAccessorNew.MyInstance.GetBitmap("TorvoZo.Resources.Status.Success", myW.Width, myW.Height)
-                    g.Clear(TorvoZo.Drawing.Colors.SilverGrey)
+                Using myWImg = SkiData.Resources.ResourceAccessorNew.MyInstance.GetBitmap("SkiData.Resources.Status.Success", myW.Width, myW.Height)
+                    g.Clear(SkiData.Drawing.Colors.SilverGrey)
                     g.DrawImageUnscaled(myWImg, 0, 0)
                 End Using
             End Using
@@ -439,9 +439,10 @@ Partial Public Class GB2CCustomerService
                 memStream.Close()
             End Using
         End Using
+        _b2cCustomerCardsGridDataSet.Pictures.Rows.Add(Picrow)
         Return _b2cCustomerCardsGridReport
     End Function
-    Private Function GetB2CCustomerFamiliesGridReport(login As Torvozo.Services.LoginView) As CrystalDecisions.CrystalReports.Engine.ReportDocument
+    Private Function GetB2CCustomerFamiliesGridReport(login As Skidata.Services.LoginView) As CrystalDecisions.CrystalReports.Engine.ReportDocument
         If login Is Nothing Then Return Nothing
 
         If _b2cCustomerFamiliesGridReport IsNot Nothing Then
@@ -464,7 +465,7 @@ Partial Public Class GB2CCustomerService
         Return _b2cCustomerFamiliesGridReport
     End Function
 
-    Private Sub InitializeB2CCustomersGridHeader(login As Torvozo.Services.LoginView, report As CrystalDecisions.CrystalReports.Engine.ReportDocument, ByRef dataSet As B2CCustomerDataSet)
+    Private Sub InitializeB2CCustomersGridHeader(login As Skidata.Services.LoginView, report As CrystalDecisions.CrystalReports.Engine.ReportDocument, ByRef dataSet As B2CCustomerDataSet)
         ' The same id goes into the Company row and into the GridReport CompanyId default, so grid
         ' rows link to that company row. Both must stay the same string.
         Dim myCompanyId As String = "DummyCompanyId" 'Dummy value.
@@ -473,7 +474,7 @@ Partial Public Class GB2CCustomerService
         InitializeReportHeader(report, myCompanyId, myCompanyLogo, login)
 
         Dim myCompanyIcon As Byte() = Nothing
-        Using myIconBitMap = Torvozo.Resources.ResourceAccessorNew.MyInstance.GetBitmap("TorvoZo.Resources.Objects.ObjectPad-B2CCustomer")
+        Using myIconBitMap = SkiData.Resources.ResourceAccessorNew.MyInstance.GetBitmap("SkiData.Resources.Objects.ObjectPad-B2CCustomer")
             myCompanyIcon = InitializeIconReport(myIconBitMap)
         End Using
 

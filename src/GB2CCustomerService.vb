@@ -10,6 +10,113 @@ Imports GDevice
 Partial Public Class GB2CCustomerService
     Inherits B2CCustomerService
 
+#Region "Constructor and instance"
+
+    Private Const _cLocalizationDomain As Integer = 2
+
+    Private Shared _myInstance As GB2CCustomerService = Nothing
+
+    ''' <summary>
+    ''' Creates every per-grid dictionary and starts on the Normal grid.
+    ''' </summary>
+    Private Sub New()
+        MyBase.New()
+        _sortOrders = New Dictionary(Of GridTypeEnum, List(Of String))()
+        _sortDirections = New Dictionary(Of GridTypeEnum, Dictionary(Of String, GDeclaration.ESortDirection))()
+        _filtersFromString = New Dictionary(Of GridTypeEnum, Dictionary(Of String, GBString))()
+        _filtersFromInfoList = New Dictionary(Of GridTypeEnum, Dictionary(Of String, GBString))()
+        _filtersFromTimePeriod = New Dictionary(Of GridTypeEnum, Dictionary(Of String, GBTimePeriod))()
+        _dataTableUpdateIsNeeded = New Dictionary(Of GridTypeEnum, Boolean)()
+        _dataTable = New Dictionary(Of GridTypeEnum, DataTable)()
+        _totalObjectsNumber = New Dictionary(Of GridTypeEnum, Integer)()
+        _totalObjectsNumberUpdateIsNeeded = New Dictionary(Of GridTypeEnum, Boolean)()
+        _filteredObjectsNumber = New Dictionary(Of GridTypeEnum, Integer)()
+        _currentPageNumber = New Dictionary(Of GridTypeEnum, Integer)()
+        _filterItems = New Dictionary(Of GridTypeEnum, Dictionary(Of String, ShortView()))()
+        _addNewB2CCustomer = New Dictionary(Of String, B2CCustomerView)()
+        _femaleValue = FindMessage(LocalizationEnum.Female)
+        _maleValue = FindMessage(LocalizationEnum.Male)
+        _actualGridType = GridTypeEnum.Normal
+        InitializeInternalValues(_actualGridType)
+    End Sub
+
+    Public Shared ReadOnly Property MyInstance() As GB2CCustomerService
+        Get
+            If _myInstance Is Nothing Then
+                _myInstance = New GB2CCustomerService()
+            End If
+            Return _myInstance
+        End Get
+    End Property
+
+    Private Shared Function FindMessage(ByVal localizationNumber As LocalizationEnum) As String
+        Return MyGMessage.FindMessage(_cLocalizationDomain, CInt(localizationNumber))
+    End Function
+
+#End Region
+
+#Region "Views"
+
+    ''' <summary>
+    ''' Nothing when the client is not found.
+    ''' </summary>
+    Public Overrides Function GetFullView(login As LoginView, id As String) As BaseView
+        Dim client As New GClient
+        If Not MyGClient.FindClient(GetCompanyCodeFromId(id), GetCodeFromId(id), client) Then
+            Return Nothing
+        End If
+        Return GetB2CCustomerFrom(client)
+    End Function
+
+    Public Overrides Function GetShortView(login As LoginView, id As String) As ShortView
+        Dim b2cCustomer As B2CCustomerView = CType(GetFullView(login, id), B2CCustomerView)
+        If b2cCustomer Is Nothing Then
+            Return Nothing
+        End If
+        Return New ShortView(b2cCustomer.Id, b2cCustomer.InternalReference, b2cCustomer.StringRepresentation)
+    End Function
+
+    ''' <summary>
+    ''' False when a field that IsMandatoryField marks mandatory is empty in the view. A list id is
+    ''' empty when it is empty or the "None" id.
+    ''' </summary>
+    Private Function CheckMandatoryFields(ByVal b2c As B2CCustomerView) As Boolean
+        Dim fields As New Dictionary(Of B2CMandatoryFieldsEnum, Boolean) From {
+            {B2CMandatoryFieldsEnum.Address1, String.IsNullOrEmpty(b2c.Address1)},
+            {B2CMandatoryFieldsEnum.Address2, String.IsNullOrEmpty(b2c.Address2)},
+            {B2CMandatoryFieldsEnum.Address3, String.IsNullOrEmpty(b2c.Address3)},
+            {B2CMandatoryFieldsEnum.Address4, String.IsNullOrEmpty(b2c.Address4)},
+            {B2CMandatoryFieldsEnum.BirthDate, b2c.BirthDateUnknown},
+            {B2CMandatoryFieldsEnum.ClientType, IsEmptyListId(b2c.B2CCustomerTypeId)},
+            {B2CMandatoryFieldsEnum.Country, IsEmptyListId(b2c.CountryId)},
+            {B2CMandatoryFieldsEnum.FaxNumber, String.IsNullOrEmpty(b2c.FaxNumber)},
+            {B2CMandatoryFieldsEnum.Sex, b2c.Kind = 0},
+            {B2CMandatoryFieldsEnum.Heading, IsEmptyListId(b2c.HeadingId)},
+            {B2CMandatoryFieldsEnum.Mail, String.IsNullOrEmpty(b2c.EMail)},
+            {B2CMandatoryFieldsEnum.MobilNumber, String.IsNullOrEmpty(b2c.MobilePhoneNumber)},
+            {B2CMandatoryFieldsEnum.Name, String.IsNullOrEmpty(b2c.LastName)},
+            {B2CMandatoryFieldsEnum.Nationality, IsEmptyListId(b2c.NationalityId)},
+            {B2CMandatoryFieldsEnum.TelephonNumber, String.IsNullOrEmpty(b2c.PhoneNumber)},
+            {B2CMandatoryFieldsEnum.Picture, b2c.Photo Is Nothing},
+            {B2CMandatoryFieldsEnum.Surname, String.IsNullOrEmpty(b2c.FirstName)},
+            {B2CMandatoryFieldsEnum.Town, String.IsNullOrEmpty(b2c.Town)},
+            {B2CMandatoryFieldsEnum.PostCode, String.IsNullOrEmpty(b2c.ZipCode)}}
+        For Each field As KeyValuePair(Of B2CMandatoryFieldsEnum, Boolean) In fields
+            If field.Value AndAlso IsMandatoryField(field.Key) Then
+                Return False
+            End If
+        Next
+        Return True
+    End Function
+
+    Private Function IsEmptyListId(ByVal id As String) As Boolean
+        Dim code As String = Nothing
+        SetValueEmptyIfNone(GetCodeFromId(id).Value, code)
+        Return String.IsNullOrEmpty(code)
+    End Function
+
+#End Region
+
     ''' <summary>
     ''' Saves a B2C customer: adds it with a new code or updates it, writes the photo, then brings
     ''' family membership and the head flag in line. Any failing step returns False at once, leaving

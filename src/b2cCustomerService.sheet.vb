@@ -1,6 +1,6 @@
-Imports GBasic = SkiData.GBasic
-Imports GGCLient = SkiData.GataGrande.GCRMClientServices
-Imports GData = SkiData.GataGrande.GCRMData
+Imports GBasic
+Imports GGCLient
+Imports GData
 Imports Skidata.Services
 Imports Skidata.CRMServices
 Imports SkiData.Resources
