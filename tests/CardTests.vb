@@ -1,5 +1,4 @@
 Imports GCRMService
-Imports Mono.Data.Sqlite
 Imports Skidata.CRMServices
 Imports Skidata.Services
 
@@ -16,32 +15,16 @@ Public Class CardTests
     Return B2CCustomerServiceManager.MyInstance.GetShortView(Cashier, "SKI|" & code)
   End Function
 
-  Private Shared Function NewCustomer() As ShortView
-    Dim view As New B2CCustomerView With {.Id = "SKI|" & Guid.NewGuid().ToString("N"), .LastName = "Tester", .FirstName = "Card",
-      .BirthDateUnknown = True, .CardsQuantityAllowed = CardQuantityEnum.Any}
-    Assert.True(Customers().UpdateObject(Cashier, view).Value, LastError())
-    Return B2CCustomerServiceManager.MyInstance.GetShortView(Cashier, view.Id)
+  Private Shared Function NewCustomerShortView() As ShortView
+    Return B2CCustomerServiceManager.MyInstance.GetShortView(Cashier, NewCustomer("Tester").Id)
   End Function
 
   Private Shared Function NewCustomerWithCard(ByRef card As CardView) As ShortView
-    Dim owner As ShortView = NewCustomer()
+    Dim owner As ShortView = NewCustomerShortView()
     Dim created As CardView = Cards().CreateCard(Cashier, owner)
     Assert.True(Cards().UpdateCard(Cashier, owner, created, True).Value)
     card = Cards().GetCards(Cashier, owner).Single()
     Return owner
-  End Function
-
-  Private Shared Function StoreValue(sql As String, ParamArray values() As Object) As Object
-    Using connection As New SqliteConnection("Data Source=" & Path.Combine(G7Path, "Data", "GData.db") & ";Version=3")
-      connection.Open()
-      Using command As SqliteCommand = connection.CreateCommand()
-        command.CommandText = sql
-        For i As Integer = 0 To values.Length - 1
-          command.Parameters.AddWithValue("@p" & i, values(i))
-        Next
-        Return command.ExecuteScalar()
-      End Using
-    End Using
   End Function
 
   <Fact>
@@ -190,14 +173,14 @@ Public Class CardTests
   <Fact>
   Public Sub NewMilesCardStoresTheEncodedNumberAndCreditsTheInitialMiles()
     Using service As GGCRMService = Start()
-      Dim owner As ShortView = NewCustomer()
+      Dim owner As ShortView = NewCustomerShortView()
       Dim card As CardView = Cards().CreateCard(Cashier, owner)
       Assert.Equal({MilesType, "SKI|MILES"}, {card.ContractTypeId, card.ContractId})
       Assert.Equal(New Date(2027, 4, 30), card.ValidityEndDate)
       Dim answer As ValidationView = Cards().UpdateCard(Cashier, owner, card, True)
       Assert.True(answer.Value, answer.Message)
       Dim stored As CardView = Cards().GetCards(Cashier, owner).Single()
-      Assert.Equal(StoreValue("SELECT Value FROM Counter WHERE Name='CardNumber'").ToString(), stored.Id)
+      Assert.Equal(Store("SELECT Value FROM Counter WHERE Name='CardNumber'").ToString(), stored.Id)
       Assert.Equal({MilesType, "SKI|MILES"}, {stored.ContractTypeId, stored.ContractId})
       Dim miles As DataTable = Customers().GetMilesHistoryReport(Cashier, owner).DataSource.Tables("MilesHistory")
       Assert.Equal({"Initial miles credit|500"}, miles.Rows.Cast(Of DataRow)().Select(Function(r) r("Label").ToString() & "|" & r("Value").ToString()).ToArray())
@@ -207,7 +190,7 @@ Public Class CardTests
   <Fact>
   Public Sub NewCardOfAModelWithoutInitialAmountCreditsNoMiles()
     Using service As GGCRMService = Start()
-      Dim owner As ShortView = NewCustomer()
+      Dim owner As ShortView = NewCustomerShortView()
       Dim card As CardView = Cards().CreateCard(Cashier, owner)
       card.ContractId = "SKI|MILES0"
       Assert.True(Cards().UpdateCard(Cashier, owner, card, True).Value)
@@ -253,11 +236,11 @@ Public Class CardTests
       card.BlockingDate = Date.Now
       Assert.True(Cards().BlockCard(Cashier, owner, card, True).Value)
       Assert.Equal("SKI|STOLEN", Cards().GetCard(Cashier, owner, card.Id).BlockingReasonId)
-      Assert.Equal("1|Stolen", StoreValue("SELECT Blocked || '|' || Reason FROM DataCarrier WHERE CompanyCode='SKI' AND SerialNumber=@p0", card.Id))
+      Assert.Equal("1|Stolen", Store("SELECT Blocked || '|' || Reason FROM DataCarrier WHERE CompanyCode='SKI' AND SerialNumber=@p0", card.Id))
       card.BlockingReasonId = String.Empty
       Assert.True(Cards().UnblockCard(Cashier, owner, card, True).Value)
       Assert.Equal(String.Empty, Cards().GetCard(Cashier, owner, card.Id).BlockingReasonId)
-      Assert.Equal(0L, StoreValue("SELECT Blocked FROM DataCarrier WHERE CompanyCode='SKI' AND SerialNumber=@p0", card.Id))
+      Assert.Equal(0L, Store("SELECT Blocked FROM DataCarrier WHERE CompanyCode='SKI' AND SerialNumber=@p0", card.Id))
     End Using
   End Sub
 

@@ -17,35 +17,14 @@ Public Class CustomerTests
     Return "SKI|" & Guid.NewGuid().ToString("N")
   End Function
 
-  Private Shared Function NewCustomer(lastName As String, Optional familyId As String = Nothing, Optional photo As Image = Nothing) As B2CCustomerView
-    Dim customer As New B2CCustomerView With {.Id = NewId(), .LastName = lastName, .FirstName = "Test", .BirthDateUnknown = True,
-      .CardsQuantityAllowed = CardQuantityEnum.Any, .FamilyId = familyId, .Photo = photo}
-    Dim result As ValidationView = Customers().UpdateObject(Cashier, customer)
-    Assert.True(result.Value, result.Message)
-    Return customer
-  End Function
-
   Private Shared Function FullView(id As String) As B2CCustomerView
     Return CType(B2CCustomerServiceManager.MyInstance.GetFullView(Cashier, id), B2CCustomerView)
   End Function
 
-  Private Shared Sub Execute(sql As String, ParamArray values() As Object)
-    Using connection As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine(G7Path, "Data", "GData.db") & ";Version=3")
-      connection.Open()
-      Using command As Mono.Data.Sqlite.SqliteCommand = connection.CreateCommand()
-        command.CommandText = sql
-        For i As Integer = 0 To values.Length - 1
-          command.Parameters.AddWithValue("@p" & i, values(i))
-        Next
-        command.ExecuteNonQuery()
-      End Using
-    End Using
-  End Sub
-
   ''' <summary>A new empty family written straight to the store (the program cannot create families; start-up clears empty ones).</summary>
   Private Shared Function NewFamily() As String
     Dim code As String = "T" & Guid.NewGuid().ToString("N").Substring(0, 12)
-    Execute("INSERT INTO Family (CompanyCode, Code, Label, FamilyType_ListCode, Mailing, FExternalRef) VALUES ('SKI', @p0, @p0, 'FAMILY', 0, '')", code)
+    Store("INSERT INTO Family (CompanyCode, Code, Label, FamilyType_ListCode, Mailing, FExternalRef) VALUES ('SKI', @p0, @p0, 'FAMILY', 0, '')", code)
     Return "SKI|" & code
   End Function
 
@@ -106,7 +85,7 @@ Public Class CustomerTests
   <Fact>
   Public Sub SaveIsRefusedWhileAConfiguredMandatoryFieldIsEmpty()
     Using Start()
-      Execute("INSERT INTO MandatoryField (CompanyCode, Field) VALUES ('SKI', 'Town')")
+      Store("INSERT INTO MandatoryField (CompanyCode, Field) VALUES ('SKI', 'Town')")
     End Using
     Try
       Using Start()
@@ -117,7 +96,7 @@ Public Class CustomerTests
         Assert.True(Customers().UpdateObject(Cashier, customer).Value)
       End Using
     Finally
-      Execute("DELETE FROM MandatoryField WHERE CompanyCode='SKI' AND Field='Town'")
+      Store("DELETE FROM MandatoryField WHERE CompanyCode='SKI' AND Field='Town'")
       Start().Dispose()
     End Try
   End Sub

@@ -64,4 +64,27 @@ Public Module ProgramHost
     Return B2CCustomerServiceManager.MyInstance.RegisteredServices(0)
   End Function
 
+  ''' <summary>Saves a new customer through the customer service; the save sets its Id and code.</summary>
+  Public Function NewCustomer(lastName As String, Optional familyId As String = Nothing, Optional photo As Drawing.Image = Nothing) As B2CCustomerView
+    Dim customer As New B2CCustomerView With {.Id = "SKI|" & Guid.NewGuid().ToString("N"), .LastName = lastName, .FirstName = "Test", .BirthDateUnknown = True,
+      .CardsQuantityAllowed = CardQuantityEnum.Any, .FamilyId = familyId, .Photo = photo}
+    Dim result As ValidationView = Customers().UpdateObject(Cashier, customer)
+    Assert.True(result.Value, result.Message)
+    Return customer
+  End Function
+
+  ''' <summary>Runs SQL on the run's store directly, for records the program gives no way to write or read.</summary>
+  Public Function Store(sql As String, ParamArray values() As Object) As Object
+    Using connection As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine(G7Path, "Data", "GData.db") & ";Version=3")
+      connection.Open()
+      Using command As Mono.Data.Sqlite.SqliteCommand = connection.CreateCommand()
+        command.CommandText = sql
+        For i As Integer = 0 To values.Length - 1
+          command.Parameters.AddWithValue("@p" & i, values(i))
+        Next
+        Return command.ExecuteScalar()
+      End Using
+    End Using
+  End Function
+
 End Module

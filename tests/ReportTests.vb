@@ -82,9 +82,7 @@ Public Class ReportTests
       Dim withoutPhoto As Byte() = Rows(Customers().GetReportSheet(Cashier, Luc), "B2CCustomerBody").Single()("Picture")
       Assert.Equal(expected.ToArray(), withoutPhoto)
 
-      Dim customer As New B2CCustomerView With {.Id = "SKI|" & Guid.NewGuid().ToString("N"), .LastName = "Photo", .FirstName = "Pia",
-                                                .BirthDateUnknown = True, .Photo = New System.Drawing.Bitmap(7, 5)}
-      Assert.True(Customers().UpdateObject(Cashier, customer).Value)
+      Dim customer As B2CCustomerView = NewCustomer("Photo", photo:=New System.Drawing.Bitmap(7, 5))
       Dim withPhoto As Byte() = Rows(Customers().GetReportSheet(Cashier, customer.Id), "B2CCustomerBody").Single()("Picture")
       Using picture As New System.Drawing.Bitmap(New MemoryStream(withPhoto))
         Assert.Equal(New System.Drawing.Size(7, 5), picture.Size)
