@@ -1,5 +1,6 @@
 ' Replacement for the vendor's GBasic platform library: value wrappers, ids, errors, messages and the
 ' SQLite store (<G7Path>\Data\GData.db) that the other replacement libraries read and write.
+Imports System.Reflection
 Imports Mono.Data.Sqlite
 
 Namespace GBasic
@@ -239,6 +240,112 @@ Namespace GBasic
 
     Friend Function Flag(r As DataRow, column As String) As Boolean
       Return Not r.IsNull(column) AndAlso CLng(r(column)) <> 0
+    End Function
+  End Module
+
+  ''' <summary>
+  ''' Maps record objects to store rows: each column has a property of the same name (GBString, GBBoolean, GBDate,
+  ''' GBDouble, Integer or enum). Writes are by key and report failures through GGBasic.SetError.
+  ''' </summary>
+  Friend Module GRecord
+
+    Friend Sub Load(target As Object, r As DataRow)
+      For Each column As DataColumn In r.Table.Columns
+        Dim p As PropertyInfo = target.GetType().GetProperty(column.ColumnName)
+        If p Is Nothing Then
+          Continue For
+        End If
+        Dim v As Object = p.GetValue(target, Nothing)
+        If TypeOf v Is GBString Then
+          CType(v, GBString).Value = GStore.Text(r, column.ColumnName)
+        ElseIf TypeOf v Is GBBoolean Then
+          CType(v, GBBoolean).Value = GStore.Flag(r, column.ColumnName)
+        ElseIf TypeOf v Is GBDate Then
+          CType(v, GBDate).Value = GStore.DateOf(r, column.ColumnName)
+        ElseIf TypeOf v Is GBInteger Then
+          CType(v, GBInteger).Value = If(r.IsNull(column), 0, CInt(r(column)))
+        ElseIf TypeOf v Is GBDouble Then
+          CType(v, GBDouble).Value = If(r.IsNull(column), 0, CDbl(r(column)))
+        ElseIf p.PropertyType.IsEnum Then
+          p.SetValue(target, [Enum].ToObject(p.PropertyType, If(r.IsNull(column), 0, CInt(r(column)))), Nothing)
+        ElseIf p.PropertyType Is GetType(Integer) Then
+          p.SetValue(target, If(r.IsNull(column), 0, CInt(r(column))), Nothing)
+        End If
+      Next
+    End Sub
+
+    ''' <summary>The values of the named properties; a null date is stored as NULL.</summary>
+    Private Function Values(target As Object, columns() As String) As List(Of Object)
+      Dim result As New List(Of Object)
+      For Each name As String In columns
+        Dim v As Object = target.GetType().GetProperty(name).GetValue(target, Nothing)
+        If TypeOf v Is GBDate AndAlso CType(v, GBDate).DateIsNull() Then
+          v = Nothing
+        End If
+        result.Add(v)
+      Next
+      Return result
+    End Function
+
+    Friend Function Insert(table As String, target As Object, columns() As String) As Boolean
+      Dim names As New List(Of String)
+      For i As Integer = 0 To columns.Length - 1
+        names.Add("@p" & i)
+      Next
+      Return Write("INSERT INTO " & table & " (" & String.Join(", ", columns) & ") VALUES (" & String.Join(", ", names) & ")",
+                   Values(target, columns), table)
+    End Function
+
+    Friend Function Update(table As String, target As Object, columns() As String, keys() As String) As Boolean
+      Dim sets As New List(Of String)
+      For i As Integer = 0 To columns.Length - 1
+        sets.Add(columns(i) & "=@p" & i)
+      Next
+      Dim all As List(Of Object) = Values(target, columns)
+      all.AddRange(Values(target, keys))
+      Return Write("UPDATE " & table & " SET " & String.Join(", ", sets) & Where(keys, columns.Length), all, table)
+    End Function
+
+    Friend Function Delete(table As String, target As Object, keys() As String) As Boolean
+      Return Write("DELETE FROM " & table & Where(keys, 0), Values(target, keys), table)
+    End Function
+
+    Private Function Where(keys() As String, first As Integer) As String
+      Dim parts As New List(Of String)
+      For i As Integer = 0 To keys.Length - 1
+        parts.Add(keys(i) & "=@p" & (first + i))
+      Next
+      Return " WHERE " & String.Join(" AND ", parts)
+    End Function
+
+    Private Function Write(sql As String, values As List(Of Object), table As String) As Boolean
+      Try
+        If GStore.Execute(sql, values.ToArray()) = 0 Then
+          GGBasic.SetError(table & " record not found.")
+          Return False
+        End If
+        Return True
+      Catch ex As Exception
+        GGBasic.SetError(table & " record not written.", ex.Message)
+        Return False
+      End Try
+    End Function
+
+    ''' <summary>Reads a stored counter (table Counter).</summary>
+    Friend Function ReadCounter(name As String) As Integer
+      Dim v As Object = GStore.Scalar("SELECT Value FROM Counter WHERE Name=@p0", name)
+      Return If(v Is Nothing OrElse IsDBNull(v), 0, CInt(v))
+    End Function
+
+    Friend Sub WriteCounter(name As String, value As Integer)
+      If GStore.Execute("UPDATE Counter SET Value=@p0 WHERE Name=@p1", value, name) = 0 Then
+        GStore.Execute("INSERT INTO Counter (Name, Value) VALUES (@p0, @p1)", name, value)
+      End If
+    End Sub
+
+    Friend Function NotFound(what As String) As Boolean
+      GGBasic.SetError(what & " not found.")
+      Return False
     End Function
   End Module
 

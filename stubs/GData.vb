@@ -269,9 +269,7 @@ Namespace GData
     Public Property Name As New GBString()
 
     Friend Sub Load(r As DataRow)
-      CompanyCode.Value = GStore.Text(r, "CompanyCode")
-      Code.Value = GStore.Text(r, "Code")
-      Name.Value = GStore.Text(r, "Name")
+      GRecord.Load(Me, r)
     End Sub
 
     ''' <summary>True when the cashier has the right (table CashierRight).</summary>
@@ -310,13 +308,7 @@ Namespace GData
     Public Property SymbolFirst As New GBBoolean()
 
     Friend Sub New(r As DataRow)
-      CompanyCode.Value = GStore.Text(r, "CompanyCode")
-      Code.Value = GStore.Text(r, "Code")
-      Label.Value = GStore.Text(r, "Label")
-      CFormat.Value = GStore.Text(r, "CFormat")
-      CodeAlpha.Value = GStore.Text(r, "CodeAlpha")
-      WithBlank.Value = GStore.Flag(r, "WithBlank")
-      SymbolFirst.Value = GStore.Flag(r, "SymbolFirst")
+      GRecord.Load(Me, r)
     End Sub
 
     ''' <summary>The amount in CFormat (invariant culture) with CodeAlpha before or after it, spaced when WithBlank.</summary>
@@ -354,10 +346,7 @@ Namespace GData
     Public Property Label As New GBString()
 
     Friend Sub Load(r As DataRow)
-      CompanyCode.Value = GStore.Text(r, "CompanyCode")
-      ListCode.Value = GStore.Text(r, "ListCode")
-      Code.Value = GStore.Text(r, "Code")
-      Label.Value = GStore.Text(r, "Label")
+      GRecord.Load(Me, r)
     End Sub
   End Class
 
@@ -367,9 +356,7 @@ Namespace GData
     Public Property Label As New GBString()
 
     Friend Sub New(r As DataRow)
-      CompanyCode.Value = GStore.Text(r, "CompanyCode")
-      Code.Value = GStore.Text(r, "Code")
-      Label.Value = GStore.Text(r, "Label")
+      GRecord.Load(Me, r)
     End Sub
   End Class
 
@@ -379,9 +366,7 @@ Namespace GData
     Public Property Label As New GBString()
 
     Friend Sub New(r As DataRow)
-      CompanyCode.Value = GStore.Text(r, "CompanyCode")
-      Code.Value = GStore.Text(r, "Code")
-      Label.Value = GStore.Text(r, "Label")
+      GRecord.Load(Me, r)
     End Sub
   End Class
 
@@ -391,9 +376,7 @@ Namespace GData
     Public Property Label As New GBString()
 
     Friend Sub Load(r As DataRow)
-      CompanyCode.Value = GStore.Text(r, "CompanyCode")
-      Code.Value = GStore.Text(r, "Code")
-      Label.Value = GStore.Text(r, "Label")
+      GRecord.Load(Me, r)
     End Sub
   End Class
 
@@ -406,10 +389,7 @@ Namespace GData
     Public Property PrinterSource As New GBInteger()
 
     Private Sub New(r As DataRow)
-      CompanyCode.Value = GStore.Text(r, "CompanyCode")
-      Code.Value = GStore.Text(r, "Code")
-      Label.Value = GStore.Text(r, "Label")
-      PrinterSource.Value = CInt(r("PrinterSource"))
+      GRecord.Load(Me, r)
     End Sub
 
     ''' <summary>The valid support of that company, code and type, or Nothing.</summary>
