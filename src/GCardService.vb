@@ -464,7 +464,7 @@ Public Class GCardService
                        bhF.CardType <> cardContractIdM OrElse
                        bhF.ContractCode.Value <> GGBasic.GetCodeFromId(contractIdN).Value OrElse
                        bhF.MilesOwner_CompanyCode.Value <> GGBasic.GetCompanyCodeFromId(ownerIdN).Value OrElse
-                       bhF.MilesOwner_Code.Value <> GGBasic.GetCodeFromId(card.ContractId).Value OrElse
+                       bhF.MilesOwner_Code.Value <> GGBasic.GetCodeFromId(ownerIdN).Value OrElse
                        DateTime.Compare(bhF.EndValidityDate.Value, card.ValidityEndDate) <> 0))
             End If
         End If

@@ -24,9 +24,9 @@ Namespace GBasic
       Return "='" & Value.Replace("'", "''") & "'"
     End Function
 
-    ''' <summary>The value as a report formula string literal.</summary>
+    ''' <summary>The value as a report parameter takes it: no quotes are added.</summary>
     Public Function VBtoCR() As String
-      Return """" & Value.Replace("""", """""") & """"
+      Return Value
     End Function
   End Class
 

@@ -224,6 +224,9 @@ Public Class CardTests
       Assert.Equal(card.Id, stored.Id)
       Assert.Equal(New Date(2028, 1, 31), stored.ValidityEndDate)
       Assert.Equal(card.Favourite, stored.Favourite)
+      ' Printing the unchanged card again draws no new number from the encoder.
+      Assert.True(Cards().UpdateCard(Cashier, owner, stored, True).Value)
+      Assert.Equal(card.Id, Store("SELECT Value FROM Counter WHERE Name='CardNumber'").ToString())
     End Using
   End Sub
 

@@ -202,7 +202,7 @@ Public Class ReportTests
       Assert.Equal({"Adult", "6-day pass", 1, 290.0F}, {sales(0)("PriceGroupLabel"), sales(0)("TicketLabel"), sales(0)("TicketQuantity"), sales(0)("Amount")})
       Assert.Equal(124.0F, sales(1)("Amount"))
       Assert.Equal("After", report.ParameterValues("PCurrencyPlace"))
-      Assert.Equal(" ""EUR""", report.ParameterValues("PCodeAlpha"))
+      Assert.Equal(" EUR", report.ParameterValues("PCodeAlpha"))
       Assert.Equal("#,##0.00", report.ParameterValues("PFormat"))
       Assert.Equal("Sales", Text(report, "Sales"))
     End Using
