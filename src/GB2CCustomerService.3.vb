@@ -261,7 +261,7 @@ Partial Public Class GB2CCustomerService
         CType(_milesHistoryReport.ReportFooterSection1.ReportObjects("TotalDebit"), CrystalDecisions.CrystalReports.Engine.TextObject).Text = CStr(Math.Abs(totalDebit))
         CType(_milesHistoryReport.ReportFooterSection1.ReportObjects("TotalCredit"), CrystalDecisions.CrystalReports.Engine.TextObject).Text = CStr(Math.Abs(totalCredit))
 
-        If totalCredit > totalDebit Then
+        If totalCredit > Math.Abs(totalDebit) Then
             CType(_milesHistoryReport.ReportFooterSection1.ReportObjects("BalanceCredit"), CrystalDecisions.CrystalReports.Engine.TextObject).Text = CStr(Math.Abs(totalCredit + totalDebit))
             CType(_milesHistoryReport.ReportFooterSection1.ReportObjects("BalanceDebit"), CrystalDecisions.CrystalReports.Engine.TextObject).Text = String.Empty
         Else

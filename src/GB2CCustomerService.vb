@@ -187,7 +187,7 @@ Partial Public Class GB2CCustomerService
                         If String.IsNullOrEmpty(cardView.BlockingReasonId) Then ' Carte active
                             If firstActiveCardFound Then
                                 client.CardQuantity = GDeclaration.ECardQuantity.several
-                                this.CardsQuantityAllowed = CardQuantityEnum.one
+                                this.CardsQuantityAllowed = CardQuantityEnum.MoreThanOne
 
                                 ' Validation view
                                 If Not String.IsNullOrEmpty(validationView.Message) Then

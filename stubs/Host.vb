@@ -140,7 +140,7 @@ Namespace Skidata.CRMServices
 
   Public Enum CardQuantityEnum
     One
-    Any
+    Any = One
     MoreThanOne
   End Enum
 

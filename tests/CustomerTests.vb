@@ -152,11 +152,14 @@ Public Class CustomerTests
       Assert.True(result.Value)
       Assert.True(String.IsNullOrEmpty(result.Message))
       Assert.Equal(CardQuantityEnum.Any, FullView(customer.Id).CardsQuantityAllowed)
+      Assert.Equal("Only one card is allowed for this customer.", cards.GetCardRight(Cashier, owner, Nothing, CardFunctionEnum.CreateCard).Message)
       Assert.True(cards.UpdateCard(Cashier, owner, cards.CreateCard(Cashier, owner), False).Value)
       result = Customers().UpdateObject(Cashier, customer)
       Assert.True(result.Value)
       Assert.Equal("The customer owns several cards, so several cards must stay allowed.", result.Message)
       Assert.Equal(CardQuantityEnum.MoreThanOne, FullView(customer.Id).CardsQuantityAllowed)
+      Assert.Equal(CardQuantityEnum.MoreThanOne, customer.CardsQuantityAllowed)
+      Assert.True(cards.GetCardRight(Cashier, owner, Nothing, CardFunctionEnum.CreateCard).Value)
     End Using
   End Sub
 

@@ -274,12 +274,22 @@ Public Class ReportTests
   End Sub
 
   <Fact>
-  Public Sub MilesHistoryWithoutMilesShowsAZeroDebitBalance()
+  Public Sub MilesHistoryWithoutMilesOrInDebitShowsADebitBalance()
     Using Start()
       Dim report As ReportDocument = Customers().GetMilesHistoryReport(Cashier, ShortViewOf(Luc))
       Assert.Empty(Rows(report, "MilesHistory"))
       Assert.Equal({"0", "0"}, {Footer(report, "TotalCredit"), Footer(report, "TotalDebit")})
       Assert.Equal({"", "0"}, {Footer(report, "BalanceCredit"), Footer(report, "BalanceDebit")})
+
+      ' Debits beyond the credits are a debit balance.
+      Dim customer As B2CCustomerView = NewCustomer("Debit")
+      For Each quantity As Integer In {10, -50}
+        Store("INSERT INTO MileHisto (CompanyCode, ClientCode, OperationType, Quantity, Label, OperationDate, UserCode, UserCompanyCode) " &
+              "VALUES ('SKI', @p0, 0, @p1, 'Test', '2026-03-01 10:00:00', 'CASH1', 'SKI')", customer.Id.Split("|"c)(1), quantity)
+      Next
+      report = Customers().GetMilesHistoryReport(Cashier, ShortViewOf(customer.Id))
+      Assert.Equal({"10", "50"}, {Footer(report, "TotalCredit"), Footer(report, "TotalDebit")})
+      Assert.Equal({"", "40"}, {Footer(report, "BalanceCredit"), Footer(report, "BalanceDebit")})
     End Using
   End Sub
 
