@@ -285,7 +285,7 @@ Public Class ReportTests
       Dim customer As B2CCustomerView = NewCustomer("Debit")
       For Each quantity As Integer In {10, -50}
         Store("INSERT INTO MileHisto (CompanyCode, ClientCode, OperationType, Quantity, Label, OperationDate, UserCode, UserCompanyCode) " &
-              "VALUES ('SKI', @p0, 0, @p1, 'Test', '2026-03-01 10:00:00', 'CASH1', 'SKI')", customer.Id.Split("|"c)(1), quantity)
+              "VALUES ('SKI', @p0, 0, @p1, 'Test', '2026-03-01 10:00:00', 'CASH1', 'SKI')", customer.InternalReference, quantity)
       Next
       report = Customers().GetMilesHistoryReport(Cashier, ShortViewOf(customer.Id))
       Assert.Equal({"10", "50"}, {Footer(report, "TotalCredit"), Footer(report, "TotalDebit")})
