@@ -302,7 +302,10 @@ Partial Public Class GB2CCustomerService ' From B2CCustomerService
                 Dim rideFilter As New GSDControl.GRideFilter
                 rideFilter.CardSerialNumber = gBadgeHisto.NumBadge.Value
                 Dim collRides As New GSDControl.GCollectionGRideView
-                collRides = GSDControl.GAccessControl.CurrentAccessControl.GetRideHistory(companyId, gBadgeHisto.DeliveryDate.Value, gBadgeHisto.EndValidityDate.Value, rideFilter, True)
+                ' With no access control present the badge keeps its row and gets no rides.
+                If GSDControl.GAccessControl.CurrentAccessControl IsNot Nothing Then
+                    collRides = GSDControl.GAccessControl.CurrentAccessControl.GetRideHistory(companyId, gBadgeHisto.DeliveryDate.Value, gBadgeHisto.EndValidityDate.Value, rideFilter, True)
+                End If
 
                 If collRides IsNot Nothing Then
                     For Each Ride As GSDControl.GRideView In collRides

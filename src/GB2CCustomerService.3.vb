@@ -204,9 +204,10 @@ Partial Public Class GB2CCustomerService
 
         InitializeReportHeader(_milesHistoryReport, companyId, companyLogo, login)
 
-        Dim imgMiles As System.Drawing.Bitmap = SkiData.Resources.CashDeskServices.ResourceAccessor.MyInstance.GetBitmap("SkiData.Resources.CashDeskServices.Objects.Loyalty")
         Dim iconMiles As Byte() = Nothing
-        iconMiles = InitializeIconReport(imgMiles)
+        Using imgMiles As System.Drawing.Bitmap = SkiData.Resources.CashDeskServices.ResourceAccessor.MyInstance.GetBitmap("SkiData.Resources.CashDeskServices.Objects.Loyalty")
+            iconMiles = InitializeIconReport(imgMiles)
+        End Using
 
         _milesHistoryDataSet.Company.Rows.Add(companyId, companyLogo, iconMiles)
 

@@ -258,10 +258,11 @@ Public Class GCardService
                         ReDim lV(_contractTypes.Values.Count - 1)
                         _contractTypes.Values.CopyTo(lV, 0)
                     End If
-                    If card IsNot Nothing AndAlso String.IsNullOrEmpty(card.ContractTypeId) Then
+                    If card IsNot Nothing AndAlso String.IsNullOrEmpty(card.ContractTypeId) AndAlso _preferredContractType IsNot Nothing Then
                         ' This changes the caller's card. An empty contract type becomes the
                         ' preferred type, which is the None entry unless the card system's
-                        ' default type was found.
+                        ' default type was found. When the card types could not be read there
+                        ' is no preferred type and the contract type stays empty.
                         card.ContractTypeId = _preferredContractType.Id
                     End If
                     Return lV

@@ -156,6 +156,22 @@ Public Class CardTests
   End Sub
 
   <Fact>
+  Public Sub NewCardOfACardSystemWhoseCardTypesCannotBeReadHasNoContractType()
+    Using service As GGCRMService = Start()
+      ' The shared card service has built its lists already; a service of its own builds them anew.
+      Dim cardsOfItsOwn As GCardService = CType(Activator.CreateInstance(GetType(GCardService), True), GCardService)
+      Store("UPDATE CardSystemCardType SET CompanyCode='NONE' WHERE CompanyCode='SKI'")
+      Try
+        Dim card As CardView = cardsOfItsOwn.CreateCard(Cashier, NewCustomerShortView())
+        Assert.True(String.IsNullOrEmpty(card.ContractTypeId))
+        Assert.Null(cardsOfItsOwn.GetListItem(Cashier, card, CardDataListEnum.ContractType))
+      Finally
+        Store("UPDATE CardSystemCardType SET CompanyCode='SKI' WHERE CompanyCode='NONE'")
+      End Try
+    End Using
+  End Sub
+
+  <Fact>
   Public Sub ContractListIsLimitedByTheCustomersMilesAccount()
     Using service As GGCRMService = Start()
       Dim paulContracts As ShortView() = Cards().GetListItem(Cashier, Cards().GetCard(Cashier, Customer("050000001"), "10000001"), CardDataListEnum.ContractId)
