@@ -9,7 +9,7 @@ Imports SkiData.Resources
 
 
 
-Partial Public Class GB2CCustomerService ' From B2CCustomerService
+Partial Public Class GB2CCustomerService
     Inherits B2CCustomerService
 
 #Region "Properties"
@@ -122,12 +122,12 @@ Partial Public Class GB2CCustomerService ' From B2CCustomerService
         ' customer with no sales.
         If GGlobal.MyGClient.GetReportSListSaleOperations(GBasic.GGBasic.GetCompanyCodeFromId(b2cCustomerShortView.Id), GBasic.GGBasic.GetCodeFromId(b2cCustomerShortView.Id), listGsaleView) Then
             For Each gClientSaleOperation In listGsaleView
-                Dim GPriceGroup As GData.GPriceGroup = GDataProxy.GetPriceGroup(gClientSaleOperation.PriceGroupCompanyCode, gClientSaleOperation.PriceGroupCode)
+                Dim priceGroup As GData.GPriceGroup = GDataProxy.GetPriceGroup(gClientSaleOperation.PriceGroupCompanyCode, gClientSaleOperation.PriceGroupCode)
                 _saleHistoryDataSet.SaleHistory.Rows.Add(New Object() {b2cCustomerShortView.Id,
                                                                        gClientSaleOperation.AccountingDate.Value,
                                                                        gClientSaleOperation.OperationDate.Value,
                                                                        gClientSaleOperation.PriceGroupCode.Value,
-                                                                       GBasic.GGBasic.GetLabelForReport(GPriceGroup),
+                                                                       GBasic.GGBasic.GetLabelForReport(priceGroup),
                                                                        gClientSaleOperation.TicketCode.Value & gClientSaleOperation.TicketUsage.ToString,
                                                                        gClientSaleOperation.TicketLabel.Value,
                                                                        gClientSaleOperation.TicketQuantity,
@@ -162,17 +162,17 @@ Partial Public Class GB2CCustomerService ' From B2CCustomerService
         ' currency, so every amount uses the same format.
         Me._saleHistoryReport.SetParameterValue("PFormat", GGlobal.MyGData.MainCurrency.CFormat.Value)
         'Underline après le code alpha (bug rapport biculturel cf: ticket 840)
-        Dim nCodeAlpha As String = GGlobal.MyGData.MainCurrency.CodeAlpha.VBtoCR()
+        Dim currencyCodeAlpha As String = GGlobal.MyGData.MainCurrency.CodeAlpha.VBtoCR()
         ' PCodeAlpha carries its own space on the side facing the amount. For example, with code
         ' EUR, WithBlank true and SymbolFirst false, it becomes " EUR" and is placed "After". With
         ' WithBlank false, it stays "EUR" with no space.
         If GGlobal.MyGData.MainCurrency.WithBlank.Value Then
             If GGlobal.MyGData.MainCurrency.SymbolFirst.Value Then
                 Me._saleHistoryReport.SetParameterValue("PCurrencyPlace", "Before")
-                nCodeAlpha &= " "
+                currencyCodeAlpha &= " "
             Else
                 Me._saleHistoryReport.SetParameterValue("PCurrencyPlace", "After")
-                nCodeAlpha = " " & nCodeAlpha
+                currencyCodeAlpha = " " & currencyCodeAlpha
             End If
         Else
             If GGlobal.MyGData.MainCurrency.SymbolFirst.Value Then
@@ -181,7 +181,7 @@ Partial Public Class GB2CCustomerService ' From B2CCustomerService
                 Me._saleHistoryReport.SetParameterValue("PCurrencyPlace", "After")
             End If
         End If
-        Me._saleHistoryReport.SetParameterValue("PCodeAlpha", nCodeAlpha)
+        Me._saleHistoryReport.SetParameterValue("PCodeAlpha", currencyCodeAlpha)
         Me._saleHistoryReport.SetParameterValue("PCurrencyWithBlank", GGlobal.MyGData.MainCurrency.WithBlank.Value)
         ' The logo section is hidden when header initialisation returned no logo bytes.
         Me._saleHistoryReport.SetParameterValue("PSuppressCompanyLogo", companyBytes Is Nothing)
@@ -231,51 +231,50 @@ Partial Public Class GB2CCustomerService ' From B2CCustomerService
         _rideHistoryDataSet.B2CCustomer.Rows.Add(New Object() {companyId, b2cCustomerShortView.Id, b2cCustomerShortView.StringRepresentation})
         'Infos sur les Badges
         _rideHistoryDataSet.Badge.B2CCustomerIdColumn.DefaultValue = b2cCustomerShortView.Id
-        Dim gBadgeHisto As GGCLient.GBadgeHisto = New GGCLient.GBadgeHisto
-        Dim badgeExists As Boolean = GGlobal.MyGClient.FindFirstBadgeHisto(GBasic.GGBasic.GetCompanyCodeFromId(b2cCustomerShortView.Id), GBasic.GGBasic.GetCodeFromId(b2cCustomerShortView.Id), gBadgeHisto)
-        ' FindFirst and FindNext refill the same gBadgeHisto on each pass, so its values are read
+        Dim badgeHisto As GGCLient.GBadgeHisto = New GGCLient.GBadgeHisto
+        Dim badgeExists As Boolean = GGlobal.MyGClient.FindFirstBadgeHisto(GBasic.GGBasic.GetCompanyCodeFromId(b2cCustomerShortView.Id), GBasic.GGBasic.GetCodeFromId(b2cCustomerShortView.Id), badgeHisto)
+        ' FindFirst and FindNext refill the same badgeHisto on each pass, so its values are read
         ' before FindNextBadgeHisto moves on. The loop ends when no further badge is found.
         While badgeExists
-            Dim nbPermission = 0
+            Dim permissionCount = 0
             Dim accessPermissions As PermissionResponseView = Nothing
             ' When no access control is present, accessPermissions stays Nothing and the badge
             ' takes the path with no permissions.
             If GAccessControl.CurrentAccessControl IsNot Nothing Then
                 ' Permissions are looked up under the company code of the logged-in user, not the
                 ' customer's company.
-                accessPermissions = GAccessControl.CurrentAccessControl.GetPermissions(GBasic.GGBasic.GetCompanyCodeFromId(login.CompanyId).Value, gBadgeHisto.NumBadge.Value)
+                accessPermissions = GAccessControl.CurrentAccessControl.GetPermissions(GBasic.GGBasic.GetCompanyCodeFromId(login.CompanyId).Value, badgeHisto.NumBadge.Value)
             End If
 
             If accessPermissions IsNot Nothing AndAlso accessPermissions.Permissions IsNot Nothing AndAlso accessPermissions.Permissions.Count > 0 Then
                 ' This counts every permission returned, including any skipped below because the
                 ' ticket is not found, so it can be larger than the number of Permission rows
                 ' added.
-                nbPermission = accessPermissions.Permissions.Count()
+                permissionCount = accessPermissions.Permissions.Count()
 
                 For Each accessPermission In accessPermissions.Permissions
-                    Dim tic As New GData.GTicket
+                    Dim ticket As New GData.GTicket
                     ' If the ticket is not found, the permission gets neither a Permission row nor
                     ' ride rows.
-                    If GGlobal.MyGData.FindTicketWithoutKey(New GBasic.GBString(accessPermission.TicketCompanyCode), New GBasic.GBString(accessPermission.TicketCode), accessPermission.TicketUsage, tic) Then
+                    If GGlobal.MyGData.FindTicketWithoutKey(New GBasic.GBString(accessPermission.TicketCompanyCode), New GBasic.GBString(accessPermission.TicketCode), accessPermission.TicketUsage, ticket) Then
 
                         'Ajout de la permission dans le DataSet
-                        _rideHistoryDataSet.Permission.Rows.Add(New Object() {gBadgeHisto.NumBadge.Value, accessPermission.Id, GGlobal.MyGData.GetLabel(tic, accessPermission.TicketUsage)})
+                        _rideHistoryDataSet.Permission.Rows.Add(New Object() {badgeHisto.NumBadge.Value, accessPermission.Id, GGlobal.MyGData.GetLabel(ticket, accessPermission.TicketUsage)})
 
                         'GTEST-4906_BD
                         Dim rideFilter As New GSDControl.GRideFilter
                         ' The filter limits rides to this badge and this permission. The query
                         ' window runs from the badge delivery date to its end of validity.
-                        rideFilter.CardSerialNumber = gBadgeHisto.NumBadge.Value
+                        rideFilter.CardSerialNumber = badgeHisto.NumBadge.Value
                         rideFilter.PermissionId = accessPermission.Id
                         rideFilter.PermissionSerialNumber = accessPermission.AccessControlPermId
-                        rideFilter.TicketCompanyCode = tic.CompanyCode.Value
-                        rideFilter.TicketCode = tic.Code.Value
+                        rideFilter.TicketCompanyCode = ticket.CompanyCode.Value
+                        rideFilter.TicketCode = ticket.Code.Value
                         rideFilter.Usage = accessPermission.TicketUsage
-                        Dim collRides As New GSDControl.GCollectionGRideView
-                        collRides = GSDControl.GAccessControl.CurrentAccessControl.GetRideHistory(companyId, gBadgeHisto.DeliveryDate.Value, gBadgeHisto.EndValidityDate.Value, rideFilter, True)
+                        Dim rides As GSDControl.GCollectionGRideView = GSDControl.GAccessControl.CurrentAccessControl.GetRideHistory(companyId, badgeHisto.DeliveryDate.Value, badgeHisto.EndValidityDate.Value, rideFilter, True)
 
-                        If collRides IsNot Nothing Then
-                            For Each Ride As GSDControl.GRideView In collRides
+                        If rides IsNot Nothing Then
+                            For Each Ride As GSDControl.GRideView In rides
                                 ' Ride rows are keyed by accessPermission.Id, the same value as
                                 ' the second column of the Permission row added above, which links
                                 ' each ride to its permission.
@@ -293,23 +292,23 @@ Partial Public Class GB2CCustomerService ' From B2CCustomerService
                 Next
             Else
                 ' With no permissions from access control, one row stands in for the badge, using
-                ' the badge number as badge, permission id and label. nbPermission = 1 matches
+                ' the badge number as badge, permission id and label. permissionCount = 1 matches
                 ' that single row, and the rides below are keyed by the badge number so they link
                 ' to it.
-                nbPermission = 1
+                permissionCount = 1
                 'Ajout de la permission dans le DataSet
-                _rideHistoryDataSet.Permission.Rows.Add(New Object() {gBadgeHisto.NumBadge.Value, gBadgeHisto.NumBadge.Value, gBadgeHisto.NumBadge.Value})
+                _rideHistoryDataSet.Permission.Rows.Add(New Object() {badgeHisto.NumBadge.Value, badgeHisto.NumBadge.Value, badgeHisto.NumBadge.Value})
                 Dim rideFilter As New GSDControl.GRideFilter
-                rideFilter.CardSerialNumber = gBadgeHisto.NumBadge.Value
-                Dim collRides As New GSDControl.GCollectionGRideView
+                rideFilter.CardSerialNumber = badgeHisto.NumBadge.Value
+                Dim rides As New GSDControl.GCollectionGRideView
                 ' With no access control present the badge keeps its row and gets no rides.
                 If GSDControl.GAccessControl.CurrentAccessControl IsNot Nothing Then
-                    collRides = GSDControl.GAccessControl.CurrentAccessControl.GetRideHistory(companyId, gBadgeHisto.DeliveryDate.Value, gBadgeHisto.EndValidityDate.Value, rideFilter, True)
+                    rides = GSDControl.GAccessControl.CurrentAccessControl.GetRideHistory(companyId, badgeHisto.DeliveryDate.Value, badgeHisto.EndValidityDate.Value, rideFilter, True)
                 End If
 
-                If collRides IsNot Nothing Then
-                    For Each Ride As GSDControl.GRideView In collRides
-                        _rideHistoryDataSet.RideHistory.Rows.Add(New Object() {gBadgeHisto.NumBadge.Value,
+                If rides IsNot Nothing Then
+                    For Each Ride As GSDControl.GRideView In rides
+                        _rideHistoryDataSet.RideHistory.Rows.Add(New Object() {badgeHisto.NumBadge.Value,
                                                                                FindMessage(LocalizationEnum.AccessControl),
                                                                                Ride.Location,
                                                                                Ride.RideDate,
@@ -322,9 +321,9 @@ Partial Public Class GB2CCustomerService ' From B2CCustomerService
             End If
 
             ' The Badge row is added only after its permission and ride rows. Its permission count
-            ' is nbPermission as set in this pass.
-            _rideHistoryDataSet.Badge.Rows.Add(New Object() {b2cCustomerShortView.Id, gBadgeHisto.NumBadge.Value, nbPermission, gBadgeHisto.DeliveryDate.Value, gBadgeHisto.EndValidityDate.Value, gBadgeHisto.Favourite.Value})
-            badgeExists = GGlobal.MyGClient.FindNextBadgeHisto(gBadgeHisto)
+            ' is permissionCount as set in this pass.
+            _rideHistoryDataSet.Badge.Rows.Add(New Object() {b2cCustomerShortView.Id, badgeHisto.NumBadge.Value, permissionCount, badgeHisto.DeliveryDate.Value, badgeHisto.EndValidityDate.Value, badgeHisto.Favourite.Value})
+            badgeExists = GGlobal.MyGClient.FindNextBadgeHisto(badgeHisto)
         End While
 
         ' Each name must be a TextObject in the ride history layout; otherwise this line throws.

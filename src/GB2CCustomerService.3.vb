@@ -141,7 +141,7 @@ Partial Public Class GB2CCustomerService
         CType(_orderHistoryReport.ReportDefinition.ReportObjects("Balance"), CrystalDecisions.CrystalReports.Engine.TextObject).Text = FindMessage(LocalizationEnum.Balance)
         CType(_orderHistoryReport.ReportDefinition.ReportObjects("BalancePrinted"), CrystalDecisions.CrystalReports.Engine.TextObject).Text = FindMessage(LocalizationEnum.BalancePrinted)
 
-        _orderHistoryReport.SetDataSource(CType(_orderHistoryDataSet, DataSet))
+        _orderHistoryReport.SetDataSource(_orderHistoryDataSet)
 
         ' Read after InitializeReportHeader, so the logo is hidden only when that call left
         ' companyLogo as Nothing.
@@ -281,7 +281,7 @@ Partial Public Class GB2CCustomerService
         CType(_milesHistoryReport.ReportDefinition.ReportObjects("Total"), CrystalDecisions.CrystalReports.Engine.TextObject).Text = FindMessage(LocalizationEnum.Total)
         CType(_milesHistoryReport.ReportDefinition.ReportObjects("Balance"), CrystalDecisions.CrystalReports.Engine.TextObject).Text = FindMessage(LocalizationEnum.Balance)
 
-        _milesHistoryReport.SetDataSource(CType(_milesHistoryDataSet, DataSet))
+        _milesHistoryReport.SetDataSource(_milesHistoryDataSet)
 
         _milesHistoryReport.SetParameterValue("PSuppressCompanyLogo", companyLogo Is Nothing)
 
@@ -387,14 +387,14 @@ Partial Public Class GB2CCustomerService
                 listType = HelperModule.InfoListType.FiliationBond
         End Select
 
-        Dim list2() As ShortView = HelperModule.GetShortViewItems(listType)
+        Dim items() As ShortView = HelperModule.GetShortViewItems(listType)
 
-        If list2 IsNot Nothing AndAlso list2.Length > 0 Then
-            ' This has list2.Length + 1 elements, so slot 0 can take the "None" entry ahead of the
+        If items IsNot Nothing AndAlso items.Length > 0 Then
+            ' This has items.Length + 1 elements, so slot 0 can take the "None" entry ahead of the
             ' copied items.
-            Dim result(list2.Length) As ShortView
+            Dim result(items.Length) As ShortView
 
-            list2.CopyTo(result, 1)
+            items.CopyTo(result, 1)
 
             result.SetValue(New ShortView("None", String.Empty, String.Empty), 0)
 

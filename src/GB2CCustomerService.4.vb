@@ -15,104 +15,104 @@ Partial Public Class GB2CCustomerService
     ''' does a flag that is not set.
     ''' </summary>
     Public Overrides Function IsMandatoryField(field As B2CMandatoryFieldsEnum) As Boolean
-        Dim cretVal As Boolean
+        Dim isMandatory As Boolean
         Select Case field
             Case B2CMandatoryFieldsEnum.Address1
                 If GGlobal.MyGClient.CConfig.MandatoryFields.Address1 = True Then
-                    cretVal = True
+                    isMandatory = True
                 End If
 
             Case B2CMandatoryFieldsEnum.Address2
                 If GGlobal.MyGClient.CConfig.MandatoryFields.Address2 = True Then
-                    cretVal = True
+                    isMandatory = True
                 End If
 
             Case B2CMandatoryFieldsEnum.Address3
                 If GGlobal.MyGClient.CConfig.MandatoryFields.Address3 = True Then
-                    cretVal = True
+                    isMandatory = True
                 End If
 
             Case B2CMandatoryFieldsEnum.Address4
                 If GGlobal.MyGClient.CConfig.MandatoryFields.Address4 = True Then
-                    cretVal = True
+                    isMandatory = True
                 End If
 
             Case B2CMandatoryFieldsEnum.BirthDate
                 If GGlobal.MyGClient.CConfig.MandatoryFields.BirthDate = True Then
-                    cretVal = True
+                    isMandatory = True
                 End If
 
             Case B2CMandatoryFieldsEnum.ClientType
                 If GGlobal.MyGClient.CConfig.MandatoryFields.ClientType = True Then
-                    cretVal = True
+                    isMandatory = True
                 End If
 
             Case B2CMandatoryFieldsEnum.Country
                 If GGlobal.MyGClient.CConfig.MandatoryFields.Country = True Then
-                    cretVal = True
+                    isMandatory = True
                 End If
 
             Case B2CMandatoryFieldsEnum.FaxNumber
                 If GGlobal.MyGClient.CConfig.MandatoryFields.FaxNumber = True Then
-                    cretVal = True
+                    isMandatory = True
                 End If
 
             Case B2CMandatoryFieldsEnum.Sex
                 If GGlobal.MyGClient.CConfig.MandatoryFields.Sex = True Then
-                    cretVal = True
+                    isMandatory = True
                 End If
 
             Case B2CMandatoryFieldsEnum.Heading
                 If GGlobal.MyGClient.CConfig.MandatoryFields.Heading = True Then
-                    cretVal = True
+                    isMandatory = True
                 End If
 
             Case B2CMandatoryFieldsEnum.Mail
                 If GGlobal.MyGClient.CConfig.MandatoryFields.Mail = True Then
-                    cretVal = True
+                    isMandatory = True
                 End If
 
             Case B2CMandatoryFieldsEnum.MobilNumber
                 If GGlobal.MyGClient.CConfig.MandatoryFields.MobilNumber = True Then
-                    cretVal = True
+                    isMandatory = True
                 End If
 
             Case B2CMandatoryFieldsEnum.Name
                 If GGlobal.MyGClient.CConfig.MandatoryFields.Name = True Then
-                    cretVal = True
+                    isMandatory = True
                 End If
 
             Case B2CMandatoryFieldsEnum.Nationality
                 If GGlobal.MyGClient.CConfig.MandatoryFields.Nationality = True Then
-                    cretVal = True
+                    isMandatory = True
                 End If
 
             Case B2CMandatoryFieldsEnum.TelephonNumber
                 If GGlobal.MyGClient.CConfig.MandatoryFields.TelephonNumber = True Then
-                    cretVal = True
+                    isMandatory = True
                 End If
 
             Case B2CMandatoryFieldsEnum.Picture
                 If GGlobal.MyGClient.CConfig.MandatoryFields.Picture Then
-                    cretVal = True
+                    isMandatory = True
                 End If
             Case B2CMandatoryFieldsEnum.Surname
                 If GGlobal.MyGClient.CConfig.MandatoryFields.Surname = True Then
-                    cretVal = True
+                    isMandatory = True
                 End If
             Case B2CMandatoryFieldsEnum.Town
                 If GGlobal.MyGClient.CConfig.MandatoryFields.Town = True Then
-                    cretVal = True
+                    isMandatory = True
                 End If
             Case B2CMandatoryFieldsEnum.PostCode
                 If GGlobal.MyGClient.CConfig.MandatoryFields.PostCode = True Then
-                    cretVal = True
+                    isMandatory = True
                 End If
 
             Case Else
-                cretVal = False
+                isMandatory = False
         End Select
-        Return cretVal
+        Return isMandatory
     End Function
 
     Private Function GetB2CCustomerFrom(client As GGCLient.GClient) As Skidata.CRMServices.B2CCustomerView
@@ -277,13 +277,13 @@ Partial Public Class GB2CCustomerService
                     ' the image is copied into a new bitmap and the original disposed. The photo
                     ' file can then be replaced or deleted while the view still holds the copy,
                     ' which the caller owns.
-                    Using myImage As New Drawing.Bitmap(file, True)
-                        Dim b As New Drawing.Bitmap(myImage.Width, myImage.Height)
+                    Using photo As New Drawing.Bitmap(file, True)
+                        Dim photoCopy As New Drawing.Bitmap(photo.Width, photo.Height)
 
-                        Using g As Drawing.Graphics = Drawing.Graphics.FromImage(b)
-                            g.DrawImage(myImage, 0, 0, myImage.Width, myImage.Height)
+                        Using g As Drawing.Graphics = Drawing.Graphics.FromImage(photoCopy)
+                            g.DrawImage(photo, 0, 0, photo.Width, photo.Height)
                         End Using
-                        Return b
+                        Return photoCopy
                     End Using
                 Catch ex As Exception
 
@@ -381,65 +381,65 @@ Partial Public Class GB2CCustomerService
         InitializeB2CCustomersGridHeader(login, _b2cCustomerCardsGridReport, _b2cCustomerCardsGridDataSet)
         InitializeB2CCustomersGridLabel(_b2cCustomerCardsGridReport, ReportGridTypeEnum.Cards)
         InitializeB2CCustomersGridDataSet(login, ReportGridTypeEnum.Cards, _b2cCustomerCardsGridDataSet)
-        Dim Picrow As B2CCustomerDataSet.PicturesRow = _b2cCustomerCardsGridDataSet.Pictures.NewPicturesRow
+        Dim picturesRow As B2CCustomerDataSet.PicturesRow = _b2cCustomerCardsGridDataSet.Pictures.NewPicturesRow
         ' Each icon is drawn on a 16 by 16 bitmap that is cleared to the row background first.
         ' Transparent icon pixels then show white or silver grey, and clearing after drawing would
         ' erase the icon.
-        Using myW As New Drawing.Bitmap(16, 16)
-            Using g As Drawing.Graphics = Drawing.Graphics.FromImage(myW)
-                Using myWImg = SkiData.Resources.ResourceAccessorNew.MyInstance.GetBitmap("SkiData.Resources.Actions.Delete", myW.Width, myW.Height)
+        Using iconBitmap As New Drawing.Bitmap(16, 16)
+            Using g As Drawing.Graphics = Drawing.Graphics.FromImage(iconBitmap)
+                Using icon = SkiData.Resources.ResourceAccessorNew.MyInstance.GetBitmap("SkiData.Resources.Actions.Delete", iconBitmap.Width, iconBitmap.Height)
                     g.Clear(Drawing.Color.White)
-                    g.DrawImageUnscaled(myWImg, 0, 0)
+                    g.DrawImageUnscaled(icon, 0, 0)
                 End Using
             End Using
             Using memStream As New System.IO.MemoryStream
                 ' The bitmap is stored as PNG bytes because the data set column holds a byte
                 ' array, not an image.
-                myW.Save(memStream, Drawing.Imaging.ImageFormat.Png)
-                Picrow.BlockedWhite = DirectCast(memStream.ToArray, Byte())
+                iconBitmap.Save(memStream, Drawing.Imaging.ImageFormat.Png)
+                picturesRow.BlockedWhite = memStream.ToArray
                 memStream.Close()
             End Using
         End Using
-        Using myW As New Drawing.Bitmap(16, 16)
-            Using g As Drawing.Graphics = Drawing.Graphics.FromImage(myW)
-                Using myWImg = SkiData.Resources.ResourceAccessorNew.MyInstance.GetBitmap("SkiData.Resources.Actions.Delete", myW.Width, myW.Height)
+        Using iconBitmap As New Drawing.Bitmap(16, 16)
+            Using g As Drawing.Graphics = Drawing.Graphics.FromImage(iconBitmap)
+                Using icon = SkiData.Resources.ResourceAccessorNew.MyInstance.GetBitmap("SkiData.Resources.Actions.Delete", iconBitmap.Width, iconBitmap.Height)
                     g.Clear(SkiData.Drawing.Colors.SilverGrey)
-                    g.DrawImageUnscaled(myWImg, 0, 0)
+                    g.DrawImageUnscaled(icon, 0, 0)
                 End Using
             End Using
             Using memStream As New System.IO.MemoryStream
-                myW.Save(memStream, Drawing.Imaging.ImageFormat.Png)
-                Picrow.BlockedGrey = DirectCast(memStream.ToArray, Byte())
+                iconBitmap.Save(memStream, Drawing.Imaging.ImageFormat.Png)
+                picturesRow.BlockedGrey = memStream.ToArray
                 memStream.Close()
             End Using
         End Using
-        Using myW As New Drawing.Bitmap(16, 16)
-            Using g As Drawing.Graphics = Drawing.Graphics.FromImage(myW)
-                Using myWImg = SkiData.Resources.ResourceAccessorNew.MyInstance.GetBitmap("SkiData.Resources.Status.Success", myW.Width, myW.Height)
+        Using iconBitmap As New Drawing.Bitmap(16, 16)
+            Using g As Drawing.Graphics = Drawing.Graphics.FromImage(iconBitmap)
+                Using icon = SkiData.Resources.ResourceAccessorNew.MyInstance.GetBitmap("SkiData.Resources.Status.Success", iconBitmap.Width, iconBitmap.Height)
                     g.Clear(Drawing.Color.White)
-                    g.DrawImageUnscaled(myWImg, 0, 0)
+                    g.DrawImageUnscaled(icon, 0, 0)
                 End Using
             End Using
             Using memStream As New System.IO.MemoryStream
-                myW.Save(memStream, Drawing.Imaging.ImageFormat.Png)
-                Picrow.ValidWhite = DirectCast(memStream.ToArray, Byte())
+                iconBitmap.Save(memStream, Drawing.Imaging.ImageFormat.Png)
+                picturesRow.ValidWhite = memStream.ToArray
                 memStream.Close()
             End Using
         End Using
-        Using myW As New Drawing.Bitmap(16, 16)
-            Using g As Drawing.Graphics = Drawing.Graphics.FromImage(myW)
-                Using myWImg = SkiData.Resources.ResourceAccessorNew.MyInstance.GetBitmap("SkiData.Resources.Status.Success", myW.Width, myW.Height)
+        Using iconBitmap As New Drawing.Bitmap(16, 16)
+            Using g As Drawing.Graphics = Drawing.Graphics.FromImage(iconBitmap)
+                Using icon = SkiData.Resources.ResourceAccessorNew.MyInstance.GetBitmap("SkiData.Resources.Status.Success", iconBitmap.Width, iconBitmap.Height)
                     g.Clear(SkiData.Drawing.Colors.SilverGrey)
-                    g.DrawImageUnscaled(myWImg, 0, 0)
+                    g.DrawImageUnscaled(icon, 0, 0)
                 End Using
             End Using
             Using memStream As New System.IO.MemoryStream
-                myW.Save(memStream, Drawing.Imaging.ImageFormat.Png)
-                Picrow.ValidGrey = DirectCast(memStream.ToArray, Byte())
+                iconBitmap.Save(memStream, Drawing.Imaging.ImageFormat.Png)
+                picturesRow.ValidGrey = memStream.ToArray
                 memStream.Close()
             End Using
         End Using
-        _b2cCustomerCardsGridDataSet.Pictures.Rows.Add(Picrow)
+        _b2cCustomerCardsGridDataSet.Pictures.Rows.Add(picturesRow)
         Return _b2cCustomerCardsGridReport
     End Function
     Private Function GetB2CCustomerFamiliesGridReport(login As Skidata.Services.LoginView) As CrystalDecisions.CrystalReports.Engine.ReportDocument

@@ -145,15 +145,15 @@ Partial Public Class GB2CCustomerService
         End If
 
         ' Objects
-        Dim this As B2CCustomerView = CType(baseObject, B2CCustomerView)
+        Dim b2cCustomer As B2CCustomerView = CType(baseObject, B2CCustomerView)
 
         ' Verification du nom du client
-        If String.IsNullOrEmpty(Trim(RTrim(this.LastName))) Then
+        If String.IsNullOrEmpty(Trim(RTrim(b2cCustomer.LastName))) Then
             Return New ValidationView(False, Me.FindMessage(LocalizationEnum.NullB2CCustomerNameIsNotAllowed))
         End If
 
         ' Verification des champs obligatoires
-        If Not CheckMandatoryFields(this) Then
+        If Not CheckMandatoryFields(b2cCustomer) Then
             Return New ValidationView(False, Me.FindMessage(LocalizationEnum.MandatoryFieldsNotFilled))
         End If
 
@@ -164,17 +164,17 @@ Partial Public Class GB2CCustomerService
         Dim client As New GClient
 
         ' Recherche du client
-        If MyGClient.FindClient(GetCompanyCodeFromId(this.Id), GetCodeFromId(this.Id), client) Then ' Le client existe
+        If MyGClient.FindClient(GetCompanyCodeFromId(b2cCustomer.Id), GetCodeFromId(b2cCustomer.Id), client) Then ' Le client existe
 
             ' Mise à jour du client
-            client = GetGClientFrom(this)
+            client = GetGClientFrom(b2cCustomer)
 
             ' Facultatif
             ' Verification si le client a deja plusieurs cartes: appliquer CardQuantity = 1 pour les client B2C sauf dans le cas ou le client a plus d'un carte
             If client.CardQuantity = GDeclaration.ECardQuantity.one Then
 
                 ' Recherche des cartes du client
-                Dim clientShortView As ShortView = CType(B2CCustomerServiceManager.MyInstance, ObjectPadServiceManager).GetShortView(login, this.Id)
+                Dim clientShortView As ShortView = CType(B2CCustomerServiceManager.MyInstance, ObjectPadServiceManager).GetShortView(login, b2cCustomer.Id)
                 Dim cardViews As CardView() = CardServiceManager.MyInstance.GetCards(login, clientShortView)
                 ' No cards found, null or empty, leaves the single-card setting as it is.
                 If cardViews IsNot Nothing AndAlso cardViews.Length > 0 Then
@@ -187,7 +187,7 @@ Partial Public Class GB2CCustomerService
                         If String.IsNullOrEmpty(cardView.BlockingReasonId) Then ' Carte active
                             If firstActiveCardFound Then
                                 client.CardQuantity = GDeclaration.ECardQuantity.several
-                                this.CardsQuantityAllowed = CardQuantityEnum.MoreThanOne
+                                b2cCustomer.CardsQuantityAllowed = CardQuantityEnum.MoreThanOne
 
                                 ' Validation view
                                 If Not String.IsNullOrEmpty(validationView.Message) Then
@@ -211,7 +211,7 @@ Partial Public Class GB2CCustomerService
         Else ' Le client n'existe pas
 
             ' Mise à jour du client
-            client = GetGClientFrom(this)
+            client = GetGClientFrom(b2cCustomer)
 
             ' Mise à jour du companyCode
             client.CompanyCode.Value = GetCompanyCodeFromId(login.CompanyId).Value
@@ -229,21 +229,21 @@ Partial Public Class GB2CCustomerService
             End If
 
             ' Update object properties
-            this.Id = FormatId(client.CompanyCode, client.Code)
-            this.InternalReference = client.Code.Value
+            b2cCustomer.Id = FormatId(client.CompanyCode, client.Code)
+            b2cCustomer.InternalReference = client.Code.Value
 
             ' Objects number update needed 
             Me._totalObjectsNumberUpdateIsNeeded(Me._actualGridType) = True
         End If
 
         ' Mise à jour de la string representation
-        this.StringRepresentation = Me.GetStringRepresentation(this)
+        b2cCustomer.StringRepresentation = Me.GetStringRepresentation(b2cCustomer)
 
         ' Indication de la mise à jour
         Me._dataTableUpdateIsNeeded(Me._actualGridType) = True
 
         ' Verification de la photo
-        If this.Photo IsNot Nothing Then
+        If b2cCustomer.Photo IsNot Nothing Then
             ' Création du répertoire
             If Not MyGBasic.MakeDirectory(MyGClient.GClientPhotoPath) Then
                 Return New ValidationView(False, HelperModule.GetExceptionString())
@@ -259,7 +259,7 @@ Partial Public Class GB2CCustomerService
                     End If
                     ' Copying into a new Bitmap lets the photo be saved as JPEG whatever its
                     ' source format; Using releases the GDI handle before returning.
-                    Using newImage As New System.Drawing.Bitmap(this.Photo)
+                    Using newImage As New System.Drawing.Bitmap(b2cCustomer.Photo)
                         newImage.Save(photoFile, Imaging.ImageFormat.Jpeg)
                     End Using
                 Catch ex As Exception
@@ -273,7 +273,7 @@ Partial Public Class GB2CCustomerService
         ' Objects
         Dim familyCurrentView As New GFamily
         Dim memberCurrentView As New GMember
-        Dim CompanChefCurrentView As New GMember
+        Dim familyHeadCurrentView As New GMember
 
         ' Recherche de la famille courante du client
         Dim resultStatus As Boolean = MyGClient.FindFamilyFromClient(client.CompanyCode, client.Code, familyCurrentView)
@@ -281,9 +281,9 @@ Partial Public Class GB2CCustomerService
         ' Recherche de la famille courrante du chef de famille
         If resultStatus Then
             ' Indique que le client appartient à une famille
-            If Not MyGClient.FindFamilyChef(familyCurrentView.CompanyCode, familyCurrentView.Code, CompanChefCurrentView) Then
+            If Not MyGClient.FindFamilyChef(familyCurrentView.CompanyCode, familyCurrentView.Code, familyHeadCurrentView) Then
                 ' Indique que le client n'a pas de chef de famille
-                CompanChefCurrentView = Nothing
+                familyHeadCurrentView = Nothing
             End If
 
             ' The client may belong to a family without a member row of its own; memberCurrentView
@@ -293,29 +293,29 @@ Partial Public Class GB2CCustomerService
             End If
         Else
             ' Indique que le client n'appartient à aucune famille
-            CompanChefCurrentView = Nothing
+            familyHeadCurrentView = Nothing
             familyCurrentView = Nothing
             memberCurrentView = Nothing
         End If
 
         ' Objects
         Dim familyWantedView As New GFamily
-        Dim companChefWantedView As New GMember
+        Dim familyHeadWantedView As New GMember
 
         ' Recherche de la famille souhaitée
-        resultStatus = MyGClient.FindFamily(GBasic.GGBasic.GetCompanyCodeFromId(this.FamilyId), GBasic.GGBasic.GetCodeFromId(this.FamilyId), familyWantedView)
+        resultStatus = MyGClient.FindFamily(GBasic.GGBasic.GetCompanyCodeFromId(b2cCustomer.FamilyId), GBasic.GGBasic.GetCodeFromId(b2cCustomer.FamilyId), familyWantedView)
 
         ' Recherche du chef de la faille souhaitée
         If resultStatus Then
             ' Indique que le client appartient à une famille
-            If Not MyGClient.FindFamilyChef(familyWantedView.CompanyCode, familyWantedView.Code, companChefWantedView) Then
+            If Not MyGClient.FindFamilyChef(familyWantedView.CompanyCode, familyWantedView.Code, familyHeadWantedView) Then
                 ' Indique que le client n'a pas de chef de famille
-                companChefWantedView = Nothing
+                familyHeadWantedView = Nothing
             End If
         Else
             ' Indique que le client n'appartient à aucune famille
             familyWantedView = Nothing
-            companChefWantedView = Nothing
+            familyHeadWantedView = Nothing
         End If
 
         ' Definition du message existant de crush existant de la famille d'origine
@@ -325,22 +325,22 @@ Partial Public Class GB2CCustomerService
         If familyCurrentView Is Nothing AndAlso familyWantedView IsNot Nothing Then 'Si pas de famille actuelle
 
             ' Un numéro de crush peut etre déjà utilisée
-            If companChefWantedView Is Nothing AndAlso Not this.FamilyHead Then 'Si pas de crush dans famille que l'on veut rentrer ou que le client n'est pas déclaré comme crush
+            If familyHeadWantedView Is Nothing AndAlso Not b2cCustomer.FamilyHead Then 'Si pas de crush dans famille que l'on veut rentrer ou que le client n'est pas déclaré comme crush
                 ' No head in the wanted family and the client is not marked as head: the client
                 ' becomes head and a notice is added.
-                this.FamilyHead = True ' Change FamilyHead du B2C à true
+                b2cCustomer.FamilyHead = True ' Change FamilyHead du B2C à true
                 ' Validation view
                 If Not String.IsNullOrEmpty(validationView.Message) Then
                     validationView.Message += vbCrLf
                 End If
                 validationView.Message += Me.FindMessage(LocalizationEnum.FDE_NoHead_B2CBecomesHead)
 
-            ElseIf companChefWantedView IsNot Nothing AndAlso FormatId(companChefWantedView.CompanyCode, companChefWantedView.Client_Code) <> FormatId(client.CompanyCode, client.Code) AndAlso this.FamilyHead Then
+            ElseIf familyHeadWantedView IsNot Nothing AndAlso FormatId(familyHeadWantedView.CompanyCode, familyHeadWantedView.Client_Code) <> FormatId(client.CompanyCode, client.Code) AndAlso b2cCustomer.FamilyHead Then
                 ' Vérifie si la famille que l'on rentre a déja un chef (différent du B2C enrtant) et si oui enlève sont statue "familyHead" du chef
                 ' Set FamilyHead of chef to false
-                companChefWantedView.FamilyChef.Value = False
+                familyHeadWantedView.FamilyChef.Value = False
 
-                If Not companChefWantedView.Update(True, Nothing) Then 'Writing default properties 
+                If Not familyHeadWantedView.Update(True, Nothing) Then 'Writing default properties 
                     Return New ValidationView(False, HelperModule.GetExceptionString())
                 End If
             End If
@@ -349,12 +349,12 @@ Partial Public Class GB2CCustomerService
             Dim memberWantedView As New GMember
 
             ' Writing du client dans la famille
-            memberWantedView.Client_Code = GetCodeFromId(this.Id)
-            memberWantedView.CompanyCode = GetCompanyCodeFromId(this.Id)
-            SetValueEmptyIfNone(GetCodeFromId(this.FamilyId), memberWantedView.Family_Code)
+            memberWantedView.Client_Code = GetCodeFromId(b2cCustomer.Id)
+            memberWantedView.CompanyCode = GetCompanyCodeFromId(b2cCustomer.Id)
+            SetValueEmptyIfNone(GetCodeFromId(b2cCustomer.FamilyId), memberWantedView.Family_Code)
             ' The head flag may have been changed above, so this row records the settled value.
-            memberWantedView.FamilyChef.Value = CBool(this.FamilyHead)
-            SetValueEmptyIfNone(GetCodeFromId(this.FiliationBondId), memberWantedView.FamilyLink_ListCode)
+            memberWantedView.FamilyChef.Value = CBool(b2cCustomer.FamilyHead)
+            SetValueEmptyIfNone(GetCodeFromId(b2cCustomer.FiliationBondId), memberWantedView.FamilyLink_ListCode)
 
             If Not memberWantedView.AddNew(True) Then
                 Return New ValidationView(False, HelperModule.GetExceptionString())
@@ -364,7 +364,7 @@ Partial Public Class GB2CCustomerService
             ' Cas ou le client n'a pas de famille
 
             ' Un numéro de crush peut etre déjà utilisée
-            If CompanChefCurrentView IsNot Nothing AndAlso FormatId(CompanChefCurrentView.CompanyCode, CompanChefCurrentView.Client_Code) = FormatId(client.CompanyCode, client.Code) Then
+            If familyHeadCurrentView IsNot Nothing AndAlso FormatId(familyHeadCurrentView.CompanyCode, familyHeadCurrentView.Client_Code) = FormatId(client.CompanyCode, client.Code) Then
                 ' Vérifie si le crush de la famille et le B2C rentrant
                 Dim restOfFamily As Boolean = False
                 Dim nextMemberView As New GMember
@@ -392,14 +392,14 @@ Partial Public Class GB2CCustomerService
                 ' written; only the family change is refused.
                 If restOfFamily Then ' S'il reste qlq'un dans la famille
                     ' Si il reste du monde dans la famille meme si le B2C crush ne bougera pas de la famille alors renvoie message d'erreur
-                    this.FamilyId = FormatId(familyCurrentView.CompanyCode, familyCurrentView.Code)
-                    this.FamilyHead = memberCurrentView.FamilyChef.Value
+                    b2cCustomer.FamilyId = FormatId(familyCurrentView.CompanyCode, familyCurrentView.Code)
+                    b2cCustomer.FamilyHead = memberCurrentView.FamilyChef.Value
                     Dim filiationBond As GInfoListItem = GetInfoListItemFromCode(HelperModule.InfoListType.FiliationBond, memberCurrentView.FamilyLink_ListCode)
 
                     If filiationBond IsNot Nothing Then
-                        this.FiliationBondId = FormatId(filiationBond.CompanyCode, filiationBond.Code)
+                        b2cCustomer.FiliationBondId = FormatId(filiationBond.CompanyCode, filiationBond.Code)
                     Else
-                        this.FiliationBondId = Nothing
+                        b2cCustomer.FiliationBondId = Nothing
                     End If
 
                     ' Retourne une erreur
@@ -419,14 +419,14 @@ Partial Public Class GB2CCustomerService
             ' Cas ou le client a une famille actuelle et une famille souhaitée
 
             ' Un numéro de crush peut etre déjà utilisée
-            If CompanChefCurrentView IsNot Nothing AndAlso FormatId(CompanChefCurrentView.CompanyCode, CompanChefCurrentView.Client_Code) = FormatId(client.CompanyCode, client.Code) Then
+            If familyHeadCurrentView IsNot Nothing AndAlso FormatId(familyHeadCurrentView.CompanyCode, familyHeadCurrentView.Client_Code) = FormatId(client.CompanyCode, client.Code) Then
                 ' Vérifie si le crush de la famille et le B2C rentrant
                 If FormatId(familyCurrentView.CompanyCode, familyCurrentView.Code) = FormatId(familyWantedView.CompanyCode, familyWantedView.Code) Then
                     ' Si le crush du Nouveau client change pas de statue (sketpi de chef de famille)
-                    If Not this.FamilyHead Then
+                    If Not b2cCustomer.FamilyHead Then
                         ' An unchecked head flag is not accepted here; the stored flag is taken
                         ' back and a notice is added.
-                        this.FamilyHead = memberCurrentView.FamilyChef.Value ' Reprend le statut de chef de famille du membre actuel
+                        b2cCustomer.FamilyHead = memberCurrentView.FamilyChef.Value ' Reprend le statut de chef de famille du membre actuel
                         ' Validation view
                         If Not String.IsNullOrEmpty(validationView.Message) Then
                             validationView.Message += vbCrLf
@@ -457,14 +457,14 @@ Partial Public Class GB2CCustomerService
 
                     ' Si il reste du monde dans la famille meme si le B2C crush ne bougera pas de la famille alors renvoie message d'erreur
                     If restOfFamily Then
-                        this.FamilyId = FormatId(familyCurrentView.CompanyCode, familyCurrentView.Code)
-                        this.FamilyHead = memberCurrentView.FamilyChef.Value
+                        b2cCustomer.FamilyId = FormatId(familyCurrentView.CompanyCode, familyCurrentView.Code)
+                        b2cCustomer.FamilyHead = memberCurrentView.FamilyChef.Value
                         Dim filiationBond As GInfoListItem = GetInfoListItemFromCode(HelperModule.InfoListType.FiliationBond, memberCurrentView.FamilyLink_ListCode)
 
                         If filiationBond IsNot Nothing Then
-                            this.FiliationBondId = FormatId(filiationBond.CompanyCode, filiationBond.Code)
+                            b2cCustomer.FiliationBondId = FormatId(filiationBond.CompanyCode, filiationBond.Code)
                         Else
-                            this.FiliationBondId = Nothing
+                            b2cCustomer.FiliationBondId = Nothing
                         End If
 
                         ' Retourne une erreur
@@ -475,30 +475,30 @@ Partial Public Class GB2CCustomerService
 
             ' A family without a head gets this client as head, with a notice, so the wanted
             ' family always ends up with one.
-            If companChefWantedView Is Nothing AndAlso Not this.FamilyHead Then ' La manière dont on recupere la famille actuelle on suppose que memberCurrentview se trouve toujours donc on ne check pas si crossref ext existe et si on devrait check l'existance de memberWantedView et le supprimer
+            If familyHeadWantedView Is Nothing AndAlso Not b2cCustomer.FamilyHead Then ' La manière dont on recupere la famille actuelle on suppose que memberCurrentview se trouve toujours donc on ne check pas si crossref ext existe et si on devrait check l'existance de memberWantedView et le supprimer
                 ' Un numéro de crush peut etre déjà utilisée
-                this.FamilyHead = True ' Change FamilyHead du B2C à true card il doit etre le chef de famille
+                b2cCustomer.FamilyHead = True ' Change FamilyHead du B2C à true card il doit etre le chef de famille
 
                 ' Validation view
                 If Not String.IsNullOrEmpty(validationView.Message) Then
                     validationView.Message += vbCrLf
                 End If
                 validationView.Message += Me.FindMessage(LocalizationEnum.FDE_NoHead_B2CBecomesHead)
-            ElseIf companChefWantedView IsNot Nothing AndAlso FormatId(companChefWantedView.CompanyCode, companChefWantedView.Client_Code) <> FormatId(client.CompanyCode, client.Code) AndAlso this.FamilyHead Then
+            ElseIf familyHeadWantedView IsNot Nothing AndAlso FormatId(familyHeadWantedView.CompanyCode, familyHeadWantedView.Client_Code) <> FormatId(client.CompanyCode, client.Code) AndAlso b2cCustomer.FamilyHead Then
                 ' Change FamilyHead du Crush à false
-                companChefWantedView.FamilyChef.Value = False
+                familyHeadWantedView.FamilyChef.Value = False
 
-                If Not companChefWantedView.Update(True, Nothing) Then 'Writing default properties 
+                If Not familyHeadWantedView.Update(True, Nothing) Then 'Writing default properties 
                     Return New ValidationView(False, HelperModule.GetExceptionString())
                 End If
             End If
 
             ' Write des family data du client
-            memberCurrentView.Client_Code = GetCodeFromId(this.Id)
-            memberCurrentView.CompanyCode = GetCompanyCodeFromId(this.Id)
-            SetValueEmptyIfNone(GetCodeFromId(this.FamilyId), memberCurrentView.Family_Code)
-            memberCurrentView.FamilyChef.Value = CBool(this.FamilyHead)
-            SetValueEmptyIfNone(GetCodeFromId(this.FiliationBondId), memberCurrentView.FamilyLink_ListCode)
+            memberCurrentView.Client_Code = GetCodeFromId(b2cCustomer.Id)
+            memberCurrentView.CompanyCode = GetCompanyCodeFromId(b2cCustomer.Id)
+            SetValueEmptyIfNone(GetCodeFromId(b2cCustomer.FamilyId), memberCurrentView.Family_Code)
+            memberCurrentView.FamilyChef.Value = CBool(b2cCustomer.FamilyHead)
+            SetValueEmptyIfNone(GetCodeFromId(b2cCustomer.FiliationBondId), memberCurrentView.FamilyLink_ListCode)
 
             If Not memberCurrentView.Update(True, Nothing) Then 'Writing default properties 
                 Return New ValidationView(False, HelperModule.GetExceptionString())
@@ -541,16 +541,16 @@ Partial Public Class GB2CCustomerService
         End If
 
         ' Objects
-        Dim this As B2CCustomerView = CType(baseView, B2CCustomerView)
+        Dim b2cCustomer As B2CCustomerView = CType(baseView, B2CCustomerView)
 
         ' G Objects
         Dim client As New GClient
 
         ' Recherche du client
-        If MyGClient.FindClient(GetCompanyCodeFromId(this.Id), GetCodeFromId(this.Id), client) Then ' Le client existe
+        If MyGClient.FindClient(GetCompanyCodeFromId(b2cCustomer.Id), GetCodeFromId(b2cCustomer.Id), client) Then ' Le client existe
 
             ' Mise à jour du client
-            client = GetGClientFrom(this)
+            client = GetGClientFrom(b2cCustomer)
 
             'Get cliend Family datas
             Dim memberView As New GMember

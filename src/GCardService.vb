@@ -31,7 +31,7 @@ Public Class GCardService
     Private Const _cLocalizationDomain As Int32 = 3
 
     Private Shared Function FindMessage(ByVal localizationNumber As LocalizationEnum) As String
-        Return GGlobal.MyGMessage.FindMessage(_cLocalizationDomain, CInt(localizationNumber))
+        Return GGlobal.MyGMessage.FindMessage(_cLocalizationDomain, localizationNumber)
     End Function
 #End Region
 
@@ -41,32 +41,32 @@ Public Class GCardService
     ''' Denies the right when there is no login, company or cashier. The company must allow at
     ''' least one of the two loyalty card options.
     ''' </summary>
-    Private Shared Function GetRight(ByVal login As LoginView, ByVal f As CardFunctionEnum) As Boolean
+    Private Shared Function GetRight(ByVal login As LoginView, ByVal cardFunction As CardFunctionEnum) As Boolean
         If login Is Nothing Then
             Return False
         End If
-        Dim c As GData.GCompany = GData.GDataProxy.GetCompany(login.CompanyId)
-        If c Is Nothing Then
+        Dim company As GData.GCompany = GData.GDataProxy.GetCompany(login.CompanyId)
+        If company Is Nothing Then
             Return False
         End If
-        If Not (c.Allow("SEPLoyaltyCardG7Keycard") Or c.Allow("SEPLoyaltyCardG7Barcode")) Then
+        If Not (company.Allow("SEPLoyaltyCardG7Keycard") Or company.Allow("SEPLoyaltyCardG7Barcode")) Then
             Return False
         End If
-        Dim k As GData.GCashier = GData.GDataProxy.GetCashier(login.UserId)
-        If k Is Nothing Then
+        Dim cashier As GData.GCashier = GData.GDataProxy.GetCashier(login.UserId)
+        If cashier Is Nothing Then
             Return False
         End If
         ' Block and unblock need both the update right and the blocking right. Functions not
         ' listed here are denied.
-        Select Case f
+        Select Case cardFunction
             Case CardFunctionEnum.CreateCard, CardFunctionEnum.UpdateCard, CardFunctionEnum.LinkContract, CardFunctionEnum.EditContract
-                Return k.Allow("SCRMCMUpdate")
+                Return cashier.Allow("SCRMCMUpdate")
             Case CardFunctionEnum.BlockCard, CardFunctionEnum.UnblockCard
-                Return k.Allow("SCRMCMUpdate") AndAlso k.Allow("SCRMCMBlockCard")
+                Return cashier.Allow("SCRMCMUpdate") AndAlso cashier.Allow("SCRMCMBlockCard")
             Case CardFunctionEnum.DeleteCard
-                Return k.Allow("SCRMCMDeleteCard")
+                Return cashier.Allow("SCRMCMDeleteCard")
             Case CardFunctionEnum.UpdateContractType
-                Return k.Allow("SCRMCMUpdateLoyalty")
+                Return cashier.Allow("SCRMCMUpdateLoyalty")
         End Select
         Return False
     End Function
@@ -74,11 +74,11 @@ Public Class GCardService
 
 #Region "Properties"
     Private Sub New()
-        Dim _cs As Object = New Object
+        Dim cardSystem As Object = New Object
         ' If the keycard card system is unavailable, the field stays Nothing. CreateCard then
         ' returns Nothing and the contract lists stay empty.
-        If GGlobal.MyGCardSystem.GetCardSystemComponent(GGCardSystem.GDeclaration.ECardSystem.LoyaltyKeycard, _cs) Then
-            _loyaltyKeycardCardSystem = CType(_cs, GGCardSystem.GCardSystem)
+        If GGlobal.MyGCardSystem.GetCardSystemComponent(GGCardSystem.GDeclaration.ECardSystem.LoyaltyKeycard, cardSystem) Then
+            _loyaltyKeycardCardSystem = CType(cardSystem, GGCardSystem.GCardSystem)
         End If
     End Sub
     Private _loyaltyKeycardCardSystem As GGCardSystem.GCardSystem = Nothing
@@ -105,10 +105,10 @@ Public Class GCardService
         End Get
     End Property
 
-    Private _CardId As String = String.Empty
+    Private _capturedCardId As String = String.Empty
 #End Region
 
-#Region "Public methodes"
+#Region "Public methods"
 
     ''' <summary>
     ''' Rights are checked first, then per-function rules. Functions without a case below are
@@ -204,14 +204,14 @@ Public Class GCardService
         If String.IsNullOrEmpty(id) Then
             Return Nothing
         End If
-        Dim bh As New GGCLient.GBadgeHisto
+        Dim badgeHisto As New GGCLient.GBadgeHisto
         Dim clientCode As GBasic.GBString = Nothing
         If b2cCustomerShortView IsNot Nothing Then
             clientCode = GBasic.GGBasic.GetCodeFromId(b2cCustomerShortView.Id)
         End If
 
-        If GGlobal.MyGClient.FindBadgeHistoFromClientAndSerialNumber(GBasic.GGBasic.GetCompanyCodeFromId(login.CompanyId), New GBasic.GBString(id), clientCode, False, bh) Then
-            Return GetCardFrom(bh)
+        If GGlobal.MyGClient.FindBadgeHistoFromClientAndSerialNumber(GBasic.GGBasic.GetCompanyCodeFromId(login.CompanyId), New GBasic.GBString(id), clientCode, False, badgeHisto) Then
+            Return GetCardFrom(badgeHisto)
         End If
         Return Nothing
     End Function
@@ -221,14 +221,14 @@ Public Class GCardService
             Return Nothing
         End If
         Dim cards As New List(Of CardView)
-        Dim bh As New GGCLient.GBadgeHisto
+        Dim badgeHisto As New GGCLient.GBadgeHisto
         ' A fresh object is passed to each FindNextBadgeHisto call, so each CardView is
         ' converted from its own record.
-        If GGlobal.MyGClient.FindFirstBadgeHisto(GBasic.GGBasic.GetCompanyCodeFromId(b2cCustomerShortView.Id), GBasic.GGBasic.GetCodeFromId(b2cCustomerShortView.Id), bh) Then
+        If GGlobal.MyGClient.FindFirstBadgeHisto(GBasic.GGBasic.GetCompanyCodeFromId(b2cCustomerShortView.Id), GBasic.GGBasic.GetCodeFromId(b2cCustomerShortView.Id), badgeHisto) Then
             Do
-                cards.Add(GetCardFrom(bh))
-                bh = New GGCLient.GBadgeHisto
-            Loop While GGlobal.MyGClient.FindNextBadgeHisto(bh)
+                cards.Add(GetCardFrom(badgeHisto))
+                badgeHisto = New GGCLient.GBadgeHisto
+            Loop While GGlobal.MyGClient.FindNextBadgeHisto(badgeHisto)
         End If
         ' Returns Nothing, not an empty array, when the customer has no cards.
         If cards.Count > 0 Then
@@ -253,10 +253,10 @@ Public Class GCardService
         Select Case cardDataList
             Case CardDataListEnum.ContractType
                 If _loyaltyKeycardCardSystem IsNot Nothing Then
-                    Dim lV As Skidata.Services.ShortView() = Nothing
+                    Dim list As Skidata.Services.ShortView() = Nothing
                     If _contractTypes IsNot Nothing AndAlso _contractTypes.Count > 0 Then
-                        ReDim lV(_contractTypes.Values.Count - 1)
-                        _contractTypes.Values.CopyTo(lV, 0)
+                        ReDim list(_contractTypes.Values.Count - 1)
+                        _contractTypes.Values.CopyTo(list, 0)
                     End If
                     If card IsNot Nothing AndAlso String.IsNullOrEmpty(card.ContractTypeId) AndAlso _preferredContractType IsNot Nothing Then
                         ' This changes the caller's card. An empty contract type becomes the
@@ -265,51 +265,51 @@ Public Class GCardService
                         ' is no preferred type and the contract type stays empty.
                         card.ContractTypeId = _preferredContractType.Id
                     End If
-                    Return lV
+                    Return list
                 End If
             Case CardDataListEnum.ContractId
                 If _loyaltyKeycardCardSystem Is Nothing OrElse card Is Nothing OrElse String.IsNullOrEmpty(card.ContractTypeId) Then
                     Return Nothing
                 End If
-                Dim lV As Skidata.Services.ShortView() = Nothing
-                Dim clientIdM As String = Nothing
+                Dim list As Skidata.Services.ShortView() = Nothing
+                Dim clientId As String = Nothing
                 If card IsNot Nothing AndAlso String.IsNullOrEmpty(card.Id) Then
                     ' A card with no Id has no stored record, so its owner is taken from the
                     ' last CreateCard call. CreateCard must therefore run before this list is
                     ' requested for a new card.
-                    clientIdM = _lastCreateCardOwner.Id
+                    clientId = _lastCreateCardOwner.Id
                 Else
-                    Dim bh As New GGCLient.GBadgeHisto
-                    If GGlobal.MyGClient.FindBadgeHistoFromSerialNumber(GBasic.GGBasic.GetCompanyCodeFromId(login.CompanyId), New GBasic.GBString(card.Id), False, bh) Then
-                        clientIdM = GBasic.GGBasic.FormatId(bh.CompanyCode, bh.Client_Code)
+                    Dim badgeHisto As New GGCLient.GBadgeHisto
+                    If GGlobal.MyGClient.FindBadgeHistoFromSerialNumber(GBasic.GGBasic.GetCompanyCodeFromId(login.CompanyId), New GBasic.GBString(card.Id), False, badgeHisto) Then
+                        clientId = GBasic.GGBasic.FormatId(badgeHisto.CompanyCode, badgeHisto.Client_Code)
                     End If
                 End If
-                Dim cardContractIdM As ECardType = GetContractTypeFromContractTypeId(card.ContractTypeId)
-                Dim ctLimitation As EContractTypeLimitation = EContractTypeLimitation.None
-                Dim sV As Skidata.Services.ShortView = Nothing
-                If cardContractIdM = ECardType.HighwayCardRoadToll Then
-                    ctLimitation = GetMilesContractLimitationFromClient(clientIdM)
+                Dim cardType As ECardType = GetContractTypeFromContractTypeId(card.ContractTypeId)
+                Dim contractLimitation As EContractTypeLimitation = EContractTypeLimitation.None
+                Dim forcedContract As Skidata.Services.ShortView = Nothing
+                If cardType = ECardType.HighwayCardRoadToll Then
+                    contractLimitation = GetMilesContractLimitationFromClient(clientId)
                 End If
-                Select Case ctLimitation
+                Select Case contractLimitation
                     Case EContractTypeLimitation.None, EContractTypeLimitation.OwnerContractNotDefined
                         ' A contract id that resolves to a customer is offered as the only
                         ' choice.
                         If Not String.IsNullOrEmpty(card.ContractId) Then
-                            Dim svToAdd As Skidata.Services.ShortView = B2CCustomerServiceManager.MyInstance.GetShortView(login, card.ContractId)
-                            If svToAdd IsNot Nothing Then
-                                sV = svToAdd
-                                lV = New Skidata.Services.ShortView() {svToAdd}
+                            Dim cardContract As Skidata.Services.ShortView = B2CCustomerServiceManager.MyInstance.GetShortView(login, card.ContractId)
+                            If cardContract IsNot Nothing Then
+                                forcedContract = cardContract
+                                list = New Skidata.Services.ShortView() {cardContract}
                             End If
                         End If
-                        If sV Is Nothing Then
+                        If forcedContract Is Nothing Then
                             Dim currentContracts() As Skidata.Services.ShortView = Nothing
-                            If _contracts IsNot Nothing AndAlso _contracts.ContainsKey(cardContractIdM) AndAlso _contracts(cardContractIdM) IsNot Nothing AndAlso _contracts(cardContractIdM).Length > 0 Then
-                                currentContracts = _contracts(cardContractIdM)
+                            If _contracts IsNot Nothing AndAlso _contracts.ContainsKey(cardType) AndAlso _contracts(cardType) IsNot Nothing AndAlso _contracts(cardType).Length > 0 Then
+                                currentContracts = _contracts(cardType)
                             End If
                             Dim isEditable As Boolean = False
                             If Not String.IsNullOrEmpty(card.ContractId) AndAlso currentContracts IsNot Nothing Then
-                                For Each cs As Skidata.Services.ShortView In currentContracts
-                                    If cs.Id = card.ContractId Then
+                                For Each configuredContract As Skidata.Services.ShortView In currentContracts
+                                    If configuredContract.Id = card.ContractId Then
                                         isEditable = True
                                         Exit For
                                     End If
@@ -317,8 +317,8 @@ Public Class GCardService
                             End If
                             If Not String.IsNullOrEmpty(card.ContractId) Then
                                 If isEditable Then
-                                    ReDim lV(currentContracts.Length - 1)
-                                    currentContracts.CopyTo(lV, 0)
+                                    ReDim list(currentContracts.Length - 1)
+                                    currentContracts.CopyTo(list, 0)
                                 Else
                                     If currentContracts IsNot Nothing Then
                                         ' The card's current contract is not among the
@@ -326,58 +326,58 @@ Public Class GCardService
                                         ' both short name and label. Example: 3 configured
                                         ' contracts give 4 entries, with the card's contract
                                         ' last.
-                                        ReDim lV(currentContracts.Length)
-                                        currentContracts.CopyTo(lV, 0)
-                                        Dim contractCodeM As String = GBasic.GGBasic.GetCodeFromId(card.ContractId).Value
-                                        lV(lV.Length - 1) = New Skidata.Services.ShortView(card.ContractId, contractCodeM, contractCodeM)
+                                        ReDim list(currentContracts.Length)
+                                        currentContracts.CopyTo(list, 0)
+                                        Dim contractCode As String = GBasic.GGBasic.GetCodeFromId(card.ContractId).Value
+                                        list(list.Length - 1) = New Skidata.Services.ShortView(card.ContractId, contractCode, contractCode)
                                     Else
-                                        Dim contractCodeM As String = GBasic.GGBasic.GetCodeFromId(card.ContractId).Value
-                                        lV = New Skidata.Services.ShortView() {New Skidata.Services.ShortView(card.ContractId, contractCodeM, contractCodeM)}
+                                        Dim contractCode As String = GBasic.GGBasic.GetCodeFromId(card.ContractId).Value
+                                        list = New Skidata.Services.ShortView() {New Skidata.Services.ShortView(card.ContractId, contractCode, contractCode)}
                                     End If
                                 End If
                             Else
                                 If currentContracts IsNot Nothing Then
-                                    ReDim lV(currentContracts.Length - 1)
-                                    currentContracts.CopyTo(lV, 0)
+                                    ReDim list(currentContracts.Length - 1)
+                                    currentContracts.CopyTo(list, 0)
                                 End If
                             End If
                         End If
                     ' A customer who owns a miles contract may only use that contract.
                     Case EContractTypeLimitation.OwnerContractDefined
-                        sV = GetMilesOwnerSVFromClient(clientIdM)
-                        lV = New Skidata.Services.ShortView() {sV}
+                        forcedContract = GetMilesOwnerSVFromClient(clientId)
+                        list = New Skidata.Services.ShortView() {forcedContract}
                     ' A linked customer may only use the owner's entry. If it cannot be
                     ' resolved, the list holds a single Nothing entry.
                     Case EContractTypeLimitation.Linked
-                        sV = GetMilesLinkSVFromClient(login, clientIdM)
-                        lV = New Skidata.Services.ShortView() {sV}
+                        forcedContract = GetMilesLinkSVFromClient(login, clientId)
+                        list = New Skidata.Services.ShortView() {forcedContract}
                 End Select
                 ' Fills an empty contract on the caller's card: first with the entry forced
                 ' above, otherwise with the preferred contract for the type.
                 If card IsNot Nothing AndAlso GetContractTypeFromContractTypeId(card.ContractTypeId) <> ECardType.None Then
                     If String.IsNullOrEmpty(card.ContractId) Then
-                        If sV Is Nothing Then
-                            If _preferredContracts.ContainsKey(cardContractIdM) Then
-                                card.ContractId = _preferredContracts(cardContractIdM).Id
+                        If forcedContract Is Nothing Then
+                            If _preferredContracts.ContainsKey(cardType) Then
+                                card.ContractId = _preferredContracts(cardType).Id
                             End If
                         Else
-                            card.ContractId = sV.Id
+                            card.ContractId = forcedContract.Id
                         End If
                     End If
                 End If
-                Return lV
+                Return list
             Case CardDataListEnum.BlockingReason
-                Dim lV As Skidata.Services.ShortView() = HelperModule.GetShortViewItems(HelperModule.InfoListType.BlockingReason)
-                If lV IsNot Nothing AndAlso lV.Length > 0 Then
+                Dim list As Skidata.Services.ShortView() = HelperModule.GetShortViewItems(HelperModule.InfoListType.BlockingReason)
+                If list IsNot Nothing AndAlso list.Length > 0 Then
                     ' Grows the array by one and shifts every reason one place right so that
                     ' the "None" entry comes first. Example: 3 reasons become 4 entries, and
                     ' the reason at index 0 moves to index 1.
-                    ReDim Preserve lV(lV.Length)
-                    For cpt As Int32 = lV.Length - 1 To 1 Step -1
-                        lV.SetValue(lV(cpt - 1), cpt)
+                    ReDim Preserve list(list.Length)
+                    For index As Int32 = list.Length - 1 To 1 Step -1
+                        list.SetValue(list(index - 1), index)
                     Next
-                    lV.SetValue(New Skidata.Services.ShortView("None", String.Empty, String.Empty), 0)
-                    Return lV
+                    list.SetValue(New Skidata.Services.ShortView("None", String.Empty, String.Empty), 0)
+                    Return list
                 Else
                     ' With no reasons configured, the list holds only the company-prefixed
                     ' "None" entry.
@@ -394,22 +394,22 @@ Public Class GCardService
         If _loyaltyKeycardCardSystem Is Nothing Then
             Return Nothing
         End If
-        Dim lV As New CardView With {.CreationDate = DateTime.Now, .DeliveryDate = DateTime.Now}
+        Dim newCard As New CardView With {.CreationDate = DateTime.Now, .DeliveryDate = DateTime.Now}
         Dim newBlockingDate As New GBasic.GBDate
         newBlockingDate.SetDateNull()
-        lV.BlockingDate = newBlockingDate.Value
+        newCard.BlockingDate = newBlockingDate.Value
         ' An empty Id marks the card as unsaved. GetListItem and UpdateCard both branch on
         ' this.
-        lV.Id = String.Empty
-        ' GetListItem has already set the preferred type on lV. The first list entry is only a
+        newCard.Id = String.Empty
+        ' GetListItem has already set the preferred type on newCard. The first list entry is only a
         ' fallback.
-        Dim cardContractTypes() As Skidata.Services.ShortView = GetListItem(login, lV, CardDataListEnum.ContractType)
-        If cardContractTypes IsNot Nothing AndAlso cardContractTypes.Length > 0 AndAlso String.IsNullOrEmpty(lV.ContractTypeId) Then
-            lV.ContractTypeId = cardContractTypes(0).Id
+        Dim cardContractTypes() As Skidata.Services.ShortView = GetListItem(login, newCard, CardDataListEnum.ContractType)
+        If cardContractTypes IsNot Nothing AndAlso cardContractTypes.Length > 0 AndAlso String.IsNullOrEmpty(newCard.ContractTypeId) Then
+            newCard.ContractTypeId = cardContractTypes(0).Id
         End If
-        Dim cardContracts() As Skidata.Services.ShortView = GetListItem(login, lV, CardDataListEnum.ContractId)
-        If cardContracts IsNot Nothing AndAlso cardContracts.Length > 0 AndAlso String.IsNullOrEmpty(lV.ContractId) Then
-            lV.ContractId = cardContracts(0).Id
+        Dim cardContracts() As Skidata.Services.ShortView = GetListItem(login, newCard, CardDataListEnum.ContractId)
+        If cardContracts IsNot Nothing AndAlso cardContracts.Length > 0 AndAlso String.IsNullOrEmpty(newCard.ContractId) Then
+            newCard.ContractId = cardContracts(0).Id
         End If
         ' The card system's default end date is used if set; otherwise the global configured
         ' end date is used.
@@ -417,8 +417,8 @@ Public Class GCardService
         If defaultEndDate.DateIsNull Then
             defaultEndDate = New GBasic.GBDate(GGlobal.MyGData.GDConfig.EndDate.Value)
         End If
-        lV.ValidityEndDate = defaultEndDate.Value
-        Return lV
+        newCard.ValidityEndDate = defaultEndDate.Value
+        Return newCard
     End Function
 
     Public Overrides Function UpdateCard(ByVal login As LoginView, ByVal b2cCustomerShortView As Skidata.Services.ShortView, ByVal card As CardView, ByVal printCard As Boolean) As Skidata.Services.ValidationView
@@ -439,66 +439,66 @@ Public Class GCardService
         End If
         ' Besides building the record, this call clears card.Id when that id is not found for
         ' this customer, so the later empty-id checks treat such a card as new. The checks
-        ' above match every condition under which it returns Nothing, so bh is always set
+        ' above match every condition under which it returns Nothing, so badgeHisto is always set
         ' here.
-        Dim bh As GGCLient.GBadgeHisto = GetBadgeHistoFrom(login, b2cCustomerShortView, card)
+        Dim badgeHisto As GGCLient.GBadgeHisto = GetBadgeHistoFrom(login, b2cCustomerShortView, card)
         Dim newBadge As Boolean = False
         Dim reprintOk As Boolean = False
-        Dim cardNumM As String = String.Empty
+        Dim cardNumber As String = String.Empty
         If String.IsNullOrEmpty(card.Id) Then
             newBadge = True
         Else
-            Dim bhF As New GGCLient.GBadgeHisto
-            If Not GGlobal.MyGClient.FindBadgeHistoFromClientAndSerialNumber(GGBasic.GetCompanyCodeFromId(login.CompanyId), New GBasic.GBString(card.Id), GGBasic.GetCodeFromId(b2cCustomerShortView.Id), False, bhF) Then
+            Dim storedBadgeHisto As New GGCLient.GBadgeHisto
+            If Not GGlobal.MyGClient.FindBadgeHistoFromClientAndSerialNumber(GGBasic.GetCompanyCodeFromId(login.CompanyId), New GBasic.GBString(card.Id), GGBasic.GetCodeFromId(b2cCustomerShortView.Id), False, storedBadgeHisto) Then
                 newBadge = True
             Else
-                Dim cardContractIdM As ECardType = GetContractTypeFromContractTypeId(card.ContractTypeId)
-                Dim ownerIdN As String = Nothing
-                Dim contractIdN As String = Nothing
-                GetDataFromCardContractId(login, card.ContractId, ownerIdN, contractIdN)
+                Dim cardType As ECardType = GetContractTypeFromContractTypeId(card.ContractTypeId)
+                Dim ownerId As String = Nothing
+                Dim contractId As String = Nothing
+                GetDataFromCardContractId(login, card.ContractId, ownerId, contractId)
                 ' An existing card is reissued only when it is not blocked, printing was
                 ' requested, and something on the card would change: card type, contract code,
                 ' a miles owner field or the end of validity. Otherwise only the stored record
                 ' is updated further down.
-                newBadge = bhF.CauseDate.DateIsNull() AndAlso (
+                newBadge = storedBadgeHisto.CauseDate.DateIsNull() AndAlso (
                        printCard AndAlso (
-                       bhF.CardType <> cardContractIdM OrElse
-                       bhF.ContractCode.Value <> GGBasic.GetCodeFromId(contractIdN).Value OrElse
-                       bhF.MilesOwner_CompanyCode.Value <> GGBasic.GetCompanyCodeFromId(ownerIdN).Value OrElse
-                       bhF.MilesOwner_Code.Value <> GGBasic.GetCodeFromId(ownerIdN).Value OrElse
-                       DateTime.Compare(bhF.EndValidityDate.Value, card.ValidityEndDate) <> 0))
+                       storedBadgeHisto.CardType <> cardType OrElse
+                       storedBadgeHisto.ContractCode.Value <> GGBasic.GetCodeFromId(contractId).Value OrElse
+                       storedBadgeHisto.MilesOwner_CompanyCode.Value <> GGBasic.GetCompanyCodeFromId(ownerId).Value OrElse
+                       storedBadgeHisto.MilesOwner_Code.Value <> GGBasic.GetCodeFromId(ownerId).Value OrElse
+                       DateTime.Compare(storedBadgeHisto.EndValidityDate.Value, card.ValidityEndDate) <> 0))
             End If
         End If
         If newBadge Then
             ' The card system comes from the contract type. An exception falls back to the
             ' loyalty keycard system, while a plain lookup failure ends the update.
-            Dim cSM As GGCardSystem.GCardSystem = _loyaltyKeycardCardSystem
+            Dim selectedCardSystem As GGCardSystem.GCardSystem = _loyaltyKeycardCardSystem
             Try
-                Dim cardSystemVal As GGCardSystem.GDeclaration.ECardSystem = GetCardSystemTypeFromContractTypeId(card.ContractTypeId)
+                Dim cardSystemType As GGCardSystem.GDeclaration.ECardSystem = GetCardSystemTypeFromContractTypeId(card.ContractTypeId)
                 Dim cardSystem As Object = New Object
-                If Not GGlobal.MyGCardSystem.GetCardSystemComponent(cardSystemVal, cardSystem) Then
+                If Not GGlobal.MyGCardSystem.GetCardSystemComponent(cardSystemType, cardSystem) Then
                     Return New ValidationView(False, HelperModule.GetExceptionString)
                 Else
-                    cSM = CType(cardSystem, GGCardSystem.GCardSystem)
+                    selectedCardSystem = CType(cardSystem, GGCardSystem.GCardSystem)
                 End If
             Catch ex As Exception
-                cSM = _loyaltyKeycardCardSystem
+                selectedCardSystem = _loyaltyKeycardCardSystem
             End Try
-            Dim printSupportM As GData.GPrintSupport = Nothing
+            Dim printSupport As GData.GPrintSupport = Nothing
             ' A new card uses the card system's own print medium. A reissue uses the first
             ' card support fed from the encoder paper source.
             If String.IsNullOrEmpty(card.Id) Then
-                printSupportM = GData.GPrintSupport.FindValidPrintSupport(cSM.CompanyCode.Value, cSM.ViewSupportCode.Value, GDevice.GDeclaration.SupportTypeEnum.CardSupport)
+                printSupport = GData.GPrintSupport.FindValidPrintSupport(selectedCardSystem.CompanyCode.Value, selectedCardSystem.ViewSupportCode.Value, GDevice.GDeclaration.SupportTypeEnum.CardSupport)
             Else
-                Dim SL As GData.GPrintSupport() = GData.GPrintSupport.GetSupports(GDevice.GDeclaration.SupportTypeEnum.CardSupport)
-                For Each S As GData.GPrintSupport In SL
-                    If S.PrinterSource.Value = GDevice.GDeclaration.EPaperSource.PrinterSourceEncoder Then
-                        printSupportM = S
+                Dim supports As GData.GPrintSupport() = GData.GPrintSupport.GetSupports(GDevice.GDeclaration.SupportTypeEnum.CardSupport)
+                For Each support As GData.GPrintSupport In supports
+                    If support.PrinterSource.Value = GDevice.GDeclaration.EPaperSource.PrinterSourceEncoder Then
+                        printSupport = support
                         Exit For
                     End If
                 Next
             End If
-            If printSupportM Is Nothing Then
+            If printSupport Is Nothing Then
                 Return New ValidationView(False, FindMessage(LocalizationEnum.InvalidMedium))
             End If
             If Not GGlobal.MyGCRMService.StartPrintingTask Then
@@ -511,28 +511,28 @@ Public Class GCardService
                 photoFilePath = String.Empty
             End If
             ' The first argument says whether this is a new card. Success needs both a True
-            ' return and reprintOk. cardNumM receives the card number used below.
-            If Not GGlobal.MyGCard.MLoyaltyCard.CreateCard(String.IsNullOrEmpty(card.Id), cSM, bh, printSupportM, photoFilePath, GetGCSClient(login, b2cCustomerShortView), cardNumM, reprintOk) OrElse Not reprintOk Then
+            ' return and reprintOk. cardNumber receives the card number used below.
+            If Not GGlobal.MyGCard.MLoyaltyCard.CreateCard(String.IsNullOrEmpty(card.Id), selectedCardSystem, badgeHisto, printSupport, photoFilePath, GetGCSClient(login, b2cCustomerShortView), cardNumber, reprintOk) OrElse Not reprintOk Then
                 Return New ValidationView(False, FindMessage(LocalizationEnum.CardCreationFailed))
             End If
         End If
         If String.IsNullOrEmpty(card.Id) Then
-            Dim clientM As New GBasic.GBString()
+            Dim clientCode As New GBasic.GBString()
             ' A number from this print run that is already bound to a client is refused before
             ' anything is stored.
-            If GGlobal.MyGClient.FindClientFromSerialNumber(GBasic.GGBasic.GetCompanyCodeFromId(login.CompanyId), New GBasic.GBString(cardNumM), clientM, False) Then
+            If GGlobal.MyGClient.FindClientFromSerialNumber(GBasic.GGBasic.GetCompanyCodeFromId(login.CompanyId), New GBasic.GBString(cardNumber), clientCode, False) Then
                 Return New ValidationView(False, FindMessage(LocalizationEnum.CardIsAlreadyAssigned))
             End If
             ' The new badge is stored as unpaid. Starting miles are credited only after it has
             ' been added, and reprintOk carries the overall result from here on.
-            bh.NumBadge.Value = cardNumM
-            bh.UnpaidCard.Value = True
-            reprintOk = bh.AddNew(True)
+            badgeHisto.NumBadge.Value = cardNumber
+            badgeHisto.UnpaidCard.Value = True
+            reprintOk = badgeHisto.AddNew(True)
             If reprintOk Then
-                reprintOk = AddInitialMilesAmount(login, bh)
+                reprintOk = AddInitialMilesAmount(login, badgeHisto)
             End If
         Else
-            reprintOk = bh.Update(True)
+            reprintOk = badgeHisto.Update(True)
         End If
         If Not reprintOk Then
             Return New ValidationView(False, HelperModule.GetExceptionString)
@@ -541,44 +541,44 @@ Public Class GCardService
     End Function
 
     Public Overrides Function BlockCard(ByVal login As LoginView, ByVal b2cCustomerShortView As Skidata.Services.ShortView, ByVal card As CardView, ByVal blockAllApplications As Boolean) As Skidata.Services.ValidationView
-        Dim bh As GGCLient.GBadgeHisto = GetBadgeHistoFrom(login, b2cCustomerShortView, card)
+        Dim badgeHisto As GGCLient.GBadgeHisto = GetBadgeHistoFrom(login, b2cCustomerShortView, card)
         ' The record update and the access-control change share one transaction. Any failure
         ' rolls it back, so neither side changes alone.
         If Not GGlobal.MyGClient.BeginTransaction Then
             Return New ValidationView(False, HelperModule.GetExceptionString)
         End If
-        If Not bh.Update(False) Then
-            Dim validationViewM As Skidata.Services.ValidationView = New ValidationView(False, HelperModule.GetExceptionString)
+        If Not badgeHisto.Update(False) Then
+            Dim failure As Skidata.Services.ValidationView = New ValidationView(False, HelperModule.GetExceptionString)
             GGlobal.MyGClient.EndTransaction(False)
-            Return validationViewM
+            Return failure
         End If
         ' When this flag is False, only the stored record changes.
         If blockAllApplications Then
-            Dim dcM As GSDControl.DataCarrierIdView = Nothing
-            If Not GSDControl.DataCarrierIdView.TryParse(bh.NumBadge.Value, dcM) Then
-                Dim validationViewM As Skidata.Services.ValidationView = New ValidationView(False, HelperModule.GetExceptionString)
+            Dim dataCarrierId As GSDControl.DataCarrierIdView = Nothing
+            If Not GSDControl.DataCarrierIdView.TryParse(badgeHisto.NumBadge.Value, dataCarrierId) Then
+                Dim failure As Skidata.Services.ValidationView = New ValidationView(False, HelperModule.GetExceptionString)
                 GGlobal.MyGClient.EndTransaction(False)
-                Return validationViewM
+                Return failure
             End If
-            Dim eV As New GBasic.GBDate(card.ValidityEndDate)
-            If eV.DateIsNull Then
-                eV.Value = GGlobal.MyGData.GDConfig.EndDate.Value
+            Dim endValidity As New GBasic.GBDate(card.ValidityEndDate)
+            If endValidity.DateIsNull Then
+                endValidity.Value = GGlobal.MyGData.GDConfig.EndDate.Value
             End If
-            Dim bRStringM As String = String.Empty
+            Dim blockingReason As String = String.Empty
             ' An unknown blocking reason sends an empty reason text.
-            Dim bRListItemM As GData.GInfoListItem = HelperModule.GetInfoListItemFromId(HelperModule.InfoListType.BlockingReason, card.BlockingReasonId)
-            If bRListItemM IsNot Nothing Then
-                bRStringM = bRListItemM.Label.Value
+            Dim blockingReasonItem As GData.GInfoListItem = HelperModule.GetInfoListItemFromId(HelperModule.InfoListType.BlockingReason, card.BlockingReasonId)
+            If blockingReasonItem IsNot Nothing Then
+                blockingReason = blockingReasonItem.Label.Value
             End If
-            Dim vV As GSDControl.ValidationView = Nothing
-            ' With no current access control, vV stays Nothing and the block counts as done.
+            Dim accessControlResult As GSDControl.ValidationView = Nothing
+            ' With no current access control, accessControlResult stays Nothing and the block counts as done.
             If GSDControl.GAccessControl.CurrentAccessControl IsNot Nothing Then
-                vV = GSDControl.GAccessControl.CurrentAccessControl.BlockDataCarrier(GBasic.GGBasic.GetCompanyCodeFromId(login.CompanyId).Value, dcM, System.DateTime.Now, eV.Value, bRStringM)
+                accessControlResult = GSDControl.GAccessControl.CurrentAccessControl.BlockDataCarrier(GBasic.GGBasic.GetCompanyCodeFromId(login.CompanyId).Value, dataCarrierId, System.DateTime.Now, endValidity.Value, blockingReason)
             End If
-            If vV IsNot Nothing AndAlso Not vV.Value Then
-                Dim validationViewM As Skidata.Services.ValidationView = New ValidationView(False, vV.ErrorMessage)
+            If accessControlResult IsNot Nothing AndAlso Not accessControlResult.Value Then
+                Dim failure As Skidata.Services.ValidationView = New ValidationView(False, accessControlResult.ErrorMessage)
                 GGlobal.MyGClient.EndTransaction(False)
-                Return validationViewM
+                Return failure
             End If
         End If
         If Not GGlobal.MyGClient.EndTransaction(True) Then
@@ -588,36 +588,36 @@ Public Class GCardService
     End Function
 
     Public Overrides Function UnblockCard(ByVal login As LoginView, ByVal b2cCustomerShortView As Skidata.Services.ShortView, ByVal card As CardView, ByVal unblockAllApplications As Boolean) As Skidata.Services.ValidationView
-        Dim bh As GGCLient.GBadgeHisto = GetBadgeHistoFrom(login, b2cCustomerShortView, card)
+        Dim badgeHisto As GGCLient.GBadgeHisto = GetBadgeHistoFrom(login, b2cCustomerShortView, card)
         If Not GGlobal.MyGClient.BeginTransaction Then
             Return New ValidationView(False, HelperModule.GetExceptionString)
         End If
-        If Not bh.Update(False) Then
-            Dim validationViewM As Skidata.Services.ValidationView = New ValidationView(False, HelperModule.GetExceptionString)
+        If Not badgeHisto.Update(False) Then
+            Dim failure As Skidata.Services.ValidationView = New ValidationView(False, HelperModule.GetExceptionString)
             GGlobal.MyGClient.EndTransaction(False)
-            Return validationViewM
+            Return failure
         End If
         ' When this flag is False, only the stored record changes.
         If unblockAllApplications Then
-            Dim dcM As GSDControl.DataCarrierIdView = Nothing
-            If Not GSDControl.DataCarrierIdView.TryParse(bh.NumBadge.Value, dcM) Then
-                Dim validationViewM As Skidata.Services.ValidationView = New ValidationView(False, HelperModule.GetExceptionString)
+            Dim dataCarrierId As GSDControl.DataCarrierIdView = Nothing
+            If Not GSDControl.DataCarrierIdView.TryParse(badgeHisto.NumBadge.Value, dataCarrierId) Then
+                Dim failure As Skidata.Services.ValidationView = New ValidationView(False, HelperModule.GetExceptionString)
                 GGlobal.MyGClient.EndTransaction(False)
-                Return validationViewM
+                Return failure
             End If
-            Dim eV As New GBasic.GBDate(card.ValidityEndDate)
-            If eV.DateIsNull Then
-                eV.Value = GGlobal.MyGData.GDConfig.EndDate.Value
+            Dim endValidity As New GBasic.GBDate(card.ValidityEndDate)
+            If endValidity.DateIsNull Then
+                endValidity.Value = GGlobal.MyGData.GDConfig.EndDate.Value
             End If
-            Dim vV As GSDControl.ValidationView = Nothing
-            ' With no current access control, vV stays Nothing and the unblock counts as done.
+            Dim accessControlResult As GSDControl.ValidationView = Nothing
+            ' With no current access control, accessControlResult stays Nothing and the unblock counts as done.
             If GSDControl.GAccessControl.CurrentAccessControl IsNot Nothing Then
-                vV = GSDControl.GAccessControl.CurrentAccessControl.UnblockDataCarrier(GBasic.GGBasic.GetCompanyCodeFromId(login.CompanyId).Value, dcM)
+                accessControlResult = GSDControl.GAccessControl.CurrentAccessControl.UnblockDataCarrier(GBasic.GGBasic.GetCompanyCodeFromId(login.CompanyId).Value, dataCarrierId)
             End If
-            If vV IsNot Nothing AndAlso Not vV.Value Then
-                Dim validationViewM As Skidata.Services.ValidationView = New ValidationView(False, vV.ErrorMessage)
+            If accessControlResult IsNot Nothing AndAlso Not accessControlResult.Value Then
+                Dim failure As Skidata.Services.ValidationView = New ValidationView(False, accessControlResult.ErrorMessage)
                 GGlobal.MyGClient.EndTransaction(False)
-                Return validationViewM
+                Return failure
             End If
         End If
         If Not GGlobal.MyGClient.EndTransaction(True) Then
@@ -630,15 +630,15 @@ Public Class GCardService
         If card Is Nothing Then
             Return New ValidationView(False, FindMessage(LocalizationEnum.NullCardIsNotAllowed))
         End If
-        Dim bh As GGCLient.GBadgeHisto = GetBadgeHistoFrom(login, b2cCustomerShortView, card)
+        Dim badgeHisto As GGCLient.GBadgeHisto = GetBadgeHistoFrom(login, b2cCustomerShortView, card)
         ' The deletion runs in its own transaction and is rolled back if it fails.
         If Not GGlobal.MyGClient.BeginTransaction Then
             Return New ValidationView(False, HelperModule.GetExceptionString)
         End If
-        If Not bh.Delete(False) Then
-            Dim validationViewM As Skidata.Services.ValidationView = New ValidationView(False, HelperModule.GetExceptionString)
+        If Not badgeHisto.Delete(False) Then
+            Dim failure As Skidata.Services.ValidationView = New ValidationView(False, HelperModule.GetExceptionString)
             GGlobal.MyGClient.EndTransaction(False)
-            Return validationViewM
+            Return failure
         End If
         If Not GGlobal.MyGClient.EndTransaction(True) Then
             Return New ValidationView(False, HelperModule.GetExceptionString)
@@ -650,11 +650,11 @@ Public Class GCardService
     ''' login is ignored. A single captured id is kept for the whole instance.
     ''' </summary>
     Public Overrides Function GetCapturedCardId(login As LoginView) As String
-        Return _CardId
+        Return _capturedCardId
     End Function
 
     Public Overrides Function SetCapturedCardId(login As LoginView, CardId As String) As ValidationView
-        _CardId = CardId
+        _capturedCardId = CardId
         Return New ValidationView(True)
     End Function
 #End Region
@@ -664,8 +664,8 @@ Public Class GCardService
     ''' Both the card Id and its name are the badge number.
     ''' </summary>
     Private Function GetCardFrom(ByVal badgeHisto As GGCLient.GBadgeHisto) As CardView
-        Dim lV As New CardView(badgeHisto.NumBadge.Value, badgeHisto.NumBadge.Value)
-        With lV
+        Dim cardView As New CardView(badgeHisto.NumBadge.Value, badgeHisto.NumBadge.Value)
+        With cardView
             .CreationDate = badgeHisto.CreationDate.Value
             .DeliveryDate = badgeHisto.DeliveryDate.Value
             .ValidityEndDate = badgeHisto.EndValidityDate.Value
@@ -697,7 +697,7 @@ Public Class GCardService
             End If
             .Favourite = badgeHisto.Favourite.Value
         End With
-        Return lV
+        Return cardView
     End Function
 
     ''' <summary>
@@ -708,16 +708,16 @@ Public Class GCardService
         If login Is Nothing OrElse customer Is Nothing OrElse card Is Nothing OrElse (GetContractTypeFromContractTypeId(card.ContractTypeId) <> ECardType.None AndAlso String.IsNullOrEmpty(card.ContractId)) Then
             Return Nothing
         End If
-        Dim bh As New GGCLient.GBadgeHisto()
+        Dim badgeHisto As New GGCLient.GBadgeHisto()
         If Not String.IsNullOrEmpty(card.Id) Then
             ' Load existing badge history
-            If Not GGlobal.MyGClient.FindBadgeHistoFromClientAndSerialNumber(GGBasic.GetCompanyCodeFromId(login.CompanyId), New GBasic.GBString(card.Id), GGBasic.GetCodeFromId(customer.Id), False, bh) Then
+            If Not GGlobal.MyGClient.FindBadgeHistoFromClientAndSerialNumber(GGBasic.GetCompanyCodeFromId(login.CompanyId), New GBasic.GBString(card.Id), GGBasic.GetCodeFromId(customer.Id), False, badgeHisto) Then
                 ' This changes the caller's card: an id not found for this customer is
                 ' cleared, and the card is then built as a new one.
                 card.Id = Nothing
             End If
         End If
-        With bh
+        With badgeHisto
             ' Company and client are set only on new records; loaded records keep their own.
             If String.IsNullOrEmpty(card.Id) Then
                 ' New badge history
@@ -755,7 +755,7 @@ Public Class GCardService
             .Valid.Value = String.IsNullOrEmpty(card.BlockingReasonId)
             .Favourite.Value = card.Favourite
         End With
-        Return bh
+        Return badgeHisto
     End Function
 
     Private Function GetGCSClient(ByVal login As LoginView, ByVal customer As Skidata.Services.ShortView) As GGCardSystem.GCSClient
@@ -792,18 +792,18 @@ Public Class GCardService
     ''' credit fails.
     ''' </summary>
     Private Function AddInitialMilesAmount(ByVal login As LoginView, ByVal BadgeHisto As GGCLient.GBadgeHisto) As Boolean
-        Dim cR As Boolean = True
-        Dim cM As New GGCLient.GClient
-        Dim cM_CardManagementModel As GBCard.GCardManagementModel = Nothing
+        Dim result As Boolean = True
+        Dim client As New GGCLient.GClient
+        Dim managementModel As GBCard.GCardManagementModel = Nothing
         If login IsNot Nothing AndAlso BadgeHisto IsNot Nothing AndAlso BadgeHisto.CardType = ECardType.HighwayCardRoadToll Then
             ' Only a customer with no miles history yet gets a credit, and only if a
             ' management model exists for the card's contract.
-            If GGlobal.MyGClient.FindClient(BadgeHisto.CompanyCode, BadgeHisto.Client_Code, cM) AndAlso Not cM.ExistAtLeastOneMileHisto AndAlso GGlobal.MyGCard.FindManagementModel(BadgeHisto.CompanyCode.Value, BadgeHisto.CardType, BadgeHisto.ContractCode.Value, cM_CardManagementModel) Then
+            If GGlobal.MyGClient.FindClient(BadgeHisto.CompanyCode, BadgeHisto.Client_Code, client) AndAlso Not client.ExistAtLeastOneMileHisto AndAlso GGlobal.MyGCard.FindManagementModel(BadgeHisto.CompanyCode.Value, BadgeHisto.CardType, BadgeHisto.ContractCode.Value, managementModel) Then
                 ' No credit is given when a miles owner is recorded on the card.
                 If String.IsNullOrEmpty(BadgeHisto.MilesOwner_Code.Value) Then
-                    Dim v As Integer = cM_CardManagementModel.GetInitialAmount
+                    Dim initialAmount As Integer = managementModel.GetInitialAmount
                     ' A zero or negative initial amount adds nothing.
-                    If v > 0 Then
+                    If initialAmount > 0 Then
                         With New GGCLient.GMileHisto
                             .CashDeskCode.Value = GGlobal.MyGCRMService.CashDesk.Code.Value
                             .CashDeskCompanyCode.Value = GGlobal.MyGCRMService.CashDesk.CompanyCode.Value
@@ -811,16 +811,16 @@ Public Class GCardService
                             .CompanyCode.Value = BadgeHisto.CompanyCode.Value
                             .Label.Value = FindMessage(LocalizationEnum.InitialMilesCreditLabel)
                             .OperationType = GGCLient.GDeclaration.EMileOperationType.Credit
-                            .Quantity = v
+                            .Quantity = initialAmount
                             .UserCode.Value = GBasic.GGBasic.GetCodeFromId(login.UserId).Value
                             .UserCompanyCode.Value = GBasic.GGBasic.GetCompanyCodeFromId(login.UserId).Value
-                            cR = .Add(True)
+                            result = .Add(True)
                         End With
                     End If
                 End If
             End If
         End If
-        Return cR
+        Return result
     End Function
 
     Private Sub InitializeLists(companyCode As GBasic.GBString)
@@ -833,68 +833,68 @@ Public Class GCardService
                 _preferredContracts = New Dictionary(Of ECardType, Skidata.Services.ShortView)
 
                 _initOk = False
-                Dim cardSystemCodeM As GGCardSystem.GDeclaration.ECardSystem = _loyaltyKeycardCardSystem.Code
-                Dim icc As New GBCard.GCollectionCardComponent
-                If GGlobal.MyGCard.GetAllCardComponents(cardSystemCodeM, icc) Then
+                Dim cardSystemCode As GGCardSystem.GDeclaration.ECardSystem = _loyaltyKeycardCardSystem.Code
+                Dim cardComponents As New GBCard.GCollectionCardComponent
+                If GGlobal.MyGCard.GetAllCardComponents(cardSystemCode, cardComponents) Then
                     ' The None entry is added first and is the preferred type unless the
                     ' default card type is found below.
                     Dim noneContractType As New Skidata.Services.ShortView
-                    noneContractType.Id = MakeContractTypeId(cardSystemCodeM, ECardType.None)
+                    noneContractType.Id = MakeContractTypeId(cardSystemCode, ECardType.None)
                     noneContractType.ShortName = String.Empty
                     noneContractType.StringRepresentation = String.Empty
                     _contractTypes.Item(ECardType.None) = noneContractType
                     _contracts.Item(ECardType.None) = Nothing
                     _preferredContractType = noneContractType
 
-                    For Each cC As GBCard.GCardComponent In icc
-                        Dim cardTypeN As ECardType = cC.GetCardType
+                    For Each cardComponent As GBCard.GCardComponent In cardComponents
+                        Dim cardType As ECardType = cardComponent.GetCardType
                         ' Token card types are never offered as contract types.
-                        If Not cardTypeN = ECardType.Token Then
-                            Dim contractTypeM As New Skidata.Services.ShortView
-                            contractTypeM.Id = MakeContractTypeId(cardSystemCodeM, cardTypeN)
-                            contractTypeM.ShortName = cardTypeN.ToString
-                            contractTypeM.StringRepresentation = cC.GetCardTypeName
-                            _contractTypes.Item(cardTypeN) = contractTypeM
+                        If Not cardType = ECardType.Token Then
+                            Dim contractType As New Skidata.Services.ShortView
+                            contractType.Id = MakeContractTypeId(cardSystemCode, cardType)
+                            contractType.ShortName = cardType.ToString
+                            contractType.StringRepresentation = cardComponent.GetCardTypeName
+                            _contractTypes.Item(cardType) = contractType
 
-                            If cardTypeN = _loyaltyKeycardCardSystem.DefaultCardType Then
-                                _preferredContractType = contractTypeM
+                            If cardType = _loyaltyKeycardCardSystem.DefaultCardType Then
+                                _preferredContractType = contractType
                             End If
 
-                            Dim queryM As String = "SELECT ltrim(rtrim([Code])) as CCode, [Label]"
-                            queryM += " FROM [ManagementModel]"
-                            queryM += " WHERE [CompanyCode]" & companyCode.VBtoSQLEgal
-                            queryM += " AND [CardType]=" & CInt(cardTypeN)
-                            queryM += " ORDER BY Code"
-                            Dim rs As GBasic.GMDBResultSet = Nothing
-                            Dim rC As Integer
-                            If cC.ExecuteQueryWithResult(queryM, rs, rC) Then
-                                Dim defaultContractCodeM As New GBasic.GBString()
-                                Dim defaultContractLabelM As New GBasic.GBString()
-                                If Not _loyaltyKeycardCardSystem.FindCardTypeInfos(cardTypeN, defaultContractCodeM, defaultContractLabelM) Then
-                                    defaultContractCodeM.Value = String.Empty
+                            Dim query As String = "SELECT ltrim(rtrim([Code])) as CCode, [Label]"
+                            query += " FROM [ManagementModel]"
+                            query += " WHERE [CompanyCode]" & companyCode.VBtoSQLEgal
+                            query += " AND [CardType]=" & CInt(cardType)
+                            query += " ORDER BY Code"
+                            Dim resultSet As GBasic.GMDBResultSet = Nothing
+                            Dim rowCount As Integer
+                            If cardComponent.ExecuteQueryWithResult(query, resultSet, rowCount) Then
+                                Dim defaultContractCode As New GBasic.GBString()
+                                Dim defaultContractLabel As New GBasic.GBString()
+                                If Not _loyaltyKeycardCardSystem.FindCardTypeInfos(cardType, defaultContractCode, defaultContractLabel) Then
+                                    defaultContractCode.Value = String.Empty
                                 End If
                                 Dim currentContracts As New List(Of Skidata.Services.ShortView)
-                                While Not rs.EOF
-                                    Dim contractM As New Skidata.Services.ShortView
-                                    contractM.Id = MakeContractId(cardTypeN, companyCode.Value, Trim(rs.rdoColumns("CCode").Value.ToString))
-                                    contractM.ShortName = Trim(rs.rdoColumns("CCode").Value.ToString)
-                                    contractM.StringRepresentation = Trim(rs.rdoColumns("Label").Value.ToString)
+                                While Not resultSet.EOF
+                                    Dim contract As New Skidata.Services.ShortView
+                                    contract.Id = MakeContractId(cardType, companyCode.Value, Trim(resultSet.rdoColumns("CCode").Value.ToString))
+                                    contract.ShortName = Trim(resultSet.rdoColumns("CCode").Value.ToString)
+                                    contract.StringRepresentation = Trim(resultSet.rdoColumns("Label").Value.ToString)
                                     ' The contract whose code matches the card type's default
                                     ' contract becomes preferred.
-                                    If Not String.IsNullOrEmpty(defaultContractCodeM.Value) AndAlso defaultContractCodeM.Value = GBasic.GGBasic.GetChildCodeFromId(contractM.Id).Value Then
-                                        _preferredContracts.Item(cardTypeN) = contractM
+                                    If Not String.IsNullOrEmpty(defaultContractCode.Value) AndAlso defaultContractCode.Value = GBasic.GGBasic.GetChildCodeFromId(contract.Id).Value Then
+                                        _preferredContracts.Item(cardType) = contract
                                     End If
-                                    currentContracts.Add(contractM)
-                                    rs.MoveNext()
+                                    currentContracts.Add(contract)
+                                    resultSet.MoveNext()
                                 End While
-                                If rs IsNot Nothing Then
-                                    rs.Close()
+                                If resultSet IsNot Nothing Then
+                                    resultSet.Close()
                                 End If
-                                _contracts.Item(cardTypeN) = currentContracts.ToArray
+                                _contracts.Item(cardType) = currentContracts.ToArray
                                 ' Without a matching default, the first contract in code order
                                 ' is preferred.
-                                If Not _preferredContracts.ContainsKey(cardTypeN) AndAlso currentContracts.Count > 0 Then
-                                    _preferredContracts.Item(cardTypeN) = currentContracts(0)
+                                If Not _preferredContracts.ContainsKey(cardType) AndAlso currentContracts.Count > 0 Then
+                                    _preferredContracts.Item(cardType) = currentContracts(0)
                                 End If
                             End If
                         End If
@@ -955,52 +955,52 @@ Public Class GCardService
     ''' Precedence is owner contract, then miles history, then link. An empty id gives None.
     ''' </summary>
     Private Function GetMilesContractLimitationFromClient(ByVal b2cCustomerId As String) As EContractTypeLimitation
-        Dim cR As EContractTypeLimitation = EContractTypeLimitation.None
+        Dim limitation As EContractTypeLimitation = EContractTypeLimitation.None
         If Not String.IsNullOrEmpty(b2cCustomerId) Then
-            Dim cM As New GGCLient.GClient
-            cM.CompanyCode.Value = GBasic.GGBasic.GetCompanyCodeFromId(b2cCustomerId).Value
-            cM.Code.Value = GBasic.GGBasic.GetCodeFromId(b2cCustomerId).Value
-            If cM.ExistAtLeastOneMileCardOwner Then
-                cR = EContractTypeLimitation.OwnerContractDefined
-            ElseIf cM.ExistAtLeastOneMileHisto Then
-                cR = EContractTypeLimitation.OwnerContractNotDefined
-            ElseIf cM.ExistAtLeastOneMileCardLinked Then
-                cR = EContractTypeLimitation.Linked
+            Dim client As New GGCLient.GClient
+            client.CompanyCode.Value = GBasic.GGBasic.GetCompanyCodeFromId(b2cCustomerId).Value
+            client.Code.Value = GBasic.GGBasic.GetCodeFromId(b2cCustomerId).Value
+            If client.ExistAtLeastOneMileCardOwner Then
+                limitation = EContractTypeLimitation.OwnerContractDefined
+            ElseIf client.ExistAtLeastOneMileHisto Then
+                limitation = EContractTypeLimitation.OwnerContractNotDefined
+            ElseIf client.ExistAtLeastOneMileCardLinked Then
+                limitation = EContractTypeLimitation.Linked
             Else
-                cR = EContractTypeLimitation.None
+                limitation = EContractTypeLimitation.None
             End If
         End If
-        Return cR
+        Return limitation
     End Function
     ''' <summary>
     ''' A matching cached entry is preferred so its label matches the contract list. Otherwise
     ''' the code is used as both short name and label.
     ''' </summary>
     Private Function GetMilesOwnerSVFromClient(ByVal b2cCustomerId As String) As Skidata.Services.ShortView
-        Dim cR As Skidata.Services.ShortView = Nothing
+        Dim result As Skidata.Services.ShortView = Nothing
         If GetMilesContractLimitationFromClient(b2cCustomerId) = EContractTypeLimitation.OwnerContractDefined Then
-            Dim cC As String = Nothing
-            Dim cM As New GGCLient.GClient
-            cM.CompanyCode.Value = GGBasic.GetCompanyCodeFromId(b2cCustomerId).Value
-            cM.Code.Value = GGBasic.GetCodeFromId(b2cCustomerId).Value
-            Dim cL As String = Nothing
-            Dim cG As String = Nothing
-            If cM.GetOwnerMileCardContract(cG, cL) Then
-                cC = GGBasic.FormatId(New GBasic.GBString(cG), New GBasic.GBString(cL))
+            Dim contractId As String = Nothing
+            Dim client As New GGCLient.GClient
+            client.CompanyCode.Value = GGBasic.GetCompanyCodeFromId(b2cCustomerId).Value
+            client.Code.Value = GGBasic.GetCodeFromId(b2cCustomerId).Value
+            Dim contractCode As String = Nothing
+            Dim contractCompanyCode As String = Nothing
+            If client.GetOwnerMileCardContract(contractCompanyCode, contractCode) Then
+                contractId = GGBasic.FormatId(New GBasic.GBString(contractCompanyCode), New GBasic.GBString(contractCode))
             End If
-            If _contracts IsNot Nothing AndAlso _contracts.ContainsKey(ECardType.HighwayCardRoadToll) AndAlso Not String.IsNullOrEmpty(cC) AndAlso _contracts(ECardType.HighwayCardRoadToll) IsNot Nothing AndAlso _contracts(ECardType.HighwayCardRoadToll).Length > 0 Then
-                For Each sV As Skidata.Services.ShortView In _contracts(ECardType.HighwayCardRoadToll)
-                    If sV.Id = cC Then
-                        cR = sV
+            If _contracts IsNot Nothing AndAlso _contracts.ContainsKey(ECardType.HighwayCardRoadToll) AndAlso Not String.IsNullOrEmpty(contractId) AndAlso _contracts(ECardType.HighwayCardRoadToll) IsNot Nothing AndAlso _contracts(ECardType.HighwayCardRoadToll).Length > 0 Then
+                For Each contract As Skidata.Services.ShortView In _contracts(ECardType.HighwayCardRoadToll)
+                    If contract.Id = contractId Then
+                        result = contract
                         Exit For
                     End If
                 Next
             End If
-            If cR Is Nothing AndAlso Not String.IsNullOrEmpty(cC) Then
-                cR = New Skidata.Services.ShortView(cC, cL, cL)
+            If result Is Nothing AndAlso Not String.IsNullOrEmpty(contractId) Then
+                result = New Skidata.Services.ShortView(contractId, contractCode, contractCode)
             End If
         End If
-        Return cR
+        Return result
     End Function
 
     ''' <summary>
@@ -1008,25 +1008,25 @@ Public Class GCardService
     ''' is not linked or the entry cannot be resolved.
     ''' </summary>
     Private Function GetMilesLinkSVFromClient(ByVal login As LoginView, ByVal b2cCustomerId As String) As Skidata.Services.ShortView
-        Dim cR As Skidata.Services.ShortView = Nothing
+        Dim result As Skidata.Services.ShortView = Nothing
         If GetMilesContractLimitationFromClient(b2cCustomerId) = EContractTypeLimitation.Linked Then
-            Dim cC As String = Nothing
-            Dim cM As New GGCLient.GClient
-            cM.CompanyCode.Value = GGBasic.GetCompanyCodeFromId(b2cCustomerId).Value
-            cM.Code.Value = GGBasic.GetCodeFromId(b2cCustomerId).Value
-            Dim cL As String = Nothing
-            Dim cG As String = Nothing
-            Dim cP As String = Nothing
-            Dim cQ As String = Nothing
-            If cM.GetLinkedMileCardContract(cQ, cP, cL, cG) Then
-                cC = GGBasic.FormatId(New GBasic.GBString(cQ), New GBasic.GBString(cP))
+            Dim ownerId As String = Nothing
+            Dim client As New GGCLient.GClient
+            client.CompanyCode.Value = GGBasic.GetCompanyCodeFromId(b2cCustomerId).Value
+            client.Code.Value = GGBasic.GetCodeFromId(b2cCustomerId).Value
+            Dim contractCode As String = Nothing
+            Dim contractCompanyCode As String = Nothing
+            Dim ownerCode As String = Nothing
+            Dim ownerCompanyCode As String = Nothing
+            If client.GetLinkedMileCardContract(ownerCompanyCode, ownerCode, contractCode, contractCompanyCode) Then
+                ownerId = GGBasic.FormatId(New GBasic.GBString(ownerCompanyCode), New GBasic.GBString(ownerCode))
             End If
-            Dim sV As Skidata.Services.ShortView = B2CCustomerServiceManager.MyInstance.GetShortView(login, cC)
-            If sV IsNot Nothing Then
-                cR = sV
+            Dim owner As Skidata.Services.ShortView = B2CCustomerServiceManager.MyInstance.GetShortView(login, ownerId)
+            If owner IsNot Nothing Then
+                result = owner
             End If
         End If
-        Return cR
+        Return result
     End Function
     ''' <summary>
     ''' A contract id that resolves to a customer owning a miles contract gives that customer as
@@ -1037,17 +1037,17 @@ Public Class GCardService
         ownerId = Nothing
         contractId = Nothing
         If Not String.IsNullOrEmpty(cardContractId) Then
-            Dim cardSV As Skidata.Services.ShortView = B2CCustomerServiceManager.MyInstance.GetShortView(login, cardContractId)
-            If cardSV IsNot Nothing Then
+            Dim customer As Skidata.Services.ShortView = B2CCustomerServiceManager.MyInstance.GetShortView(login, cardContractId)
+            If customer IsNot Nothing Then
                 ' Owner
-                Dim clientM As New GGCLient.GClient
-                clientM.CompanyCode.Value = GGBasic.GetCompanyCodeFromId(cardSV.Id).Value
-                clientM.Code.Value = GGBasic.GetCodeFromId(cardSV.Id).Value
-                Dim contractCodeL As String = Nothing
-                Dim contractCompanyCodeL As String = Nothing
-                If clientM.GetOwnerMileCardContract(contractCompanyCodeL, contractCodeL) Then
+                Dim client As New GGCLient.GClient
+                client.CompanyCode.Value = GGBasic.GetCompanyCodeFromId(customer.Id).Value
+                client.Code.Value = GGBasic.GetCodeFromId(customer.Id).Value
+                Dim contractCode As String = Nothing
+                Dim contractCompanyCode As String = Nothing
+                If client.GetOwnerMileCardContract(contractCompanyCode, contractCode) Then
                     ownerId = cardContractId
-                    contractId = GGBasic.FormatId(New GBasic.GBString(contractCompanyCodeL), New GBasic.GBString(contractCodeL))
+                    contractId = GGBasic.FormatId(New GBasic.GBString(contractCompanyCode), New GBasic.GBString(contractCode))
                 End If
             Else
                 ' Linked

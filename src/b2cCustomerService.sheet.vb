@@ -59,7 +59,7 @@ Partial Public Class GB2CCustomerService
 
             Dim gClient As New GGCLient.GClient
 
-            Dim mileMaxCard As Boolean = False
+            Dim moreCardsThanListed As Boolean = False
             ' When no client is found, the customer and card tables stay empty, but the labels
             ' and parameters below are still set and a report is still returned.
             If GGlobal.MyGClient.FindClient(GBasic.GGBasic.GetCompanyCodeFromId(id), GBasic.GGBasic.GetCodeFromId(id), gClient) Then
@@ -171,7 +171,7 @@ Partial Public Class GB2CCustomerService
                     Do
                         ' The cap applies in read order before sorting, so the list holds the
                         ' first 20 records returned, not necessarily the 20 newest. Any
-                        ' further record only sets mileMaxCard.
+                        ' further record only sets moreCardsThanListed.
                         If badgeList.Count < 20 Then
                             ' The key sorts cards newest first. Date.MaxValue minus the
                             ' creation date gets smaller as the date gets later. For creation
@@ -183,7 +183,7 @@ Partial Public Class GB2CCustomerService
                             ' same date, the one read later sorts first.
                             badgeList.Add((Date.MaxValue - gBadge.CreationDate.Value).Ticks.ToString() & (Integer.MaxValue - badgeList.Count).ToString(), gBadge)
                         Else
-                            mileMaxCard = True
+                            moreCardsThanListed = True
                         End If
 
                         ' Each stored entry must be its own object. Refilling one instance
@@ -281,139 +281,139 @@ Partial Public Class GB2CCustomerService
 
             ' Objects are looked up by their name in the report design. A renamed or missing
             ' object, or one that is not a TextObject, makes the sheet fail here.
-            Dim obj As TextObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("PrivateData"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.PrivateData)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("Name"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.Name)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("FirstName"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.Firstname)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("BirthDate"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.BirthDate)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("Nationality"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.Nationality)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("Sex"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.Kind)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("Comment"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.Comment)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("ContactData"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.ContactData)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("Phone"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.Phone)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("MobilePhone"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.MobilePhone)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("Fax"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.Fax)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("EMail"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.EMail)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("MailingData"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.MailingData)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("MailingAllowedValue"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.MailingName)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("CommercialMailsValue"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.CommercialMailingName)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("ThirdPartMailValue"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.ThirdPartMailingName)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("Heading"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.Heading)
+            Dim textObject As TextObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("PrivateData"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.PrivateData)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("Name"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.Name)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("FirstName"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.Firstname)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("BirthDate"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.BirthDate)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("Nationality"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.Nationality)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("Sex"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.Kind)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("Comment"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.Comment)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("ContactData"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.ContactData)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("Phone"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.Phone)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("MobilePhone"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.MobilePhone)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("Fax"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.Fax)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("EMail"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.EMail)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("MailingData"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.MailingData)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("MailingAllowedValue"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.MailingName)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("CommercialMailsValue"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.CommercialMailingName)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("ThirdPartMailValue"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.ThirdPartMailingName)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("Heading"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.Heading)
 
             ' The three consent flags each switch one text object between Allowed and
             ' NotAllowed.
             If gClient IsNot Nothing AndAlso gClient.Mailing.Value Then
-                obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("MailsAllowedOrNotValue"), TextObject)
-                obj.Text = FindMessage(LocalizationEnum.Allowed)
+                textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("MailsAllowedOrNotValue"), TextObject)
+                textObject.Text = FindMessage(LocalizationEnum.Allowed)
             Else
-                obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("MailsAllowedOrNotValue"), TextObject)
-                obj.Text = FindMessage(LocalizationEnum.NotAllowed)
+                textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("MailsAllowedOrNotValue"), TextObject)
+                textObject.Text = FindMessage(LocalizationEnum.NotAllowed)
             End If
 
             If gClient IsNot Nothing AndAlso gClient.CommercialMailing.Value Then
-                obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("CommercialAllowedOrNot"), TextObject)
-                obj.Text = FindMessage(LocalizationEnum.Allowed)
+                textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("CommercialAllowedOrNot"), TextObject)
+                textObject.Text = FindMessage(LocalizationEnum.Allowed)
             Else
-                obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("CommercialAllowedOrNot"), TextObject)
-                obj.Text = FindMessage(LocalizationEnum.NotAllowed)
+                textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("CommercialAllowedOrNot"), TextObject)
+                textObject.Text = FindMessage(LocalizationEnum.NotAllowed)
             End If
 
             If gClient IsNot Nothing AndAlso gClient.ThirdPartMailing.Value Then
-                obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("ThirdPartAllowedOrNot"), TextObject)
-                obj.Text = FindMessage(LocalizationEnum.Allowed)
+                textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("ThirdPartAllowedOrNot"), TextObject)
+                textObject.Text = FindMessage(LocalizationEnum.Allowed)
             Else
-                obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("ThirdPartAllowedOrNot"), TextObject)
-                obj.Text = FindMessage(LocalizationEnum.NotAllowed)
+                textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("ThirdPartAllowedOrNot"), TextObject)
+                textObject.Text = FindMessage(LocalizationEnum.NotAllowed)
             End If
 
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("GeneralData"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.GeneralData)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("B2BCustomer"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.B2BCustomer)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("B2CCustomerType"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.B2CCustomerType)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("InternalRef"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.InternalRef)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("ExternalRef"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.ExternalRef)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("Address"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.Address)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("ZipCode"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.ZipCode)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("Town"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.Town)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("Country"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.Country)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("CardHistory"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.CardHistory)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("NumBadge"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.NumBadge)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("UpdateDate"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.CreationDate)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("DeliveryDate"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.DeliveryDate)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("EndValidityDate"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.EndValidityDate)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("CauseDate"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.CauseDate)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("CauseListCode"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.CauseListCode)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("ContractType"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.ContractType)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("GeneralData"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.GeneralData)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("B2BCustomer"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.B2BCustomer)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("B2CCustomerType"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.B2CCustomerType)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("InternalRef"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.InternalRef)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("ExternalRef"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.ExternalRef)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("Address"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.Address)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("ZipCode"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.ZipCode)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("Town"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.Town)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("Country"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.Country)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("CardHistory"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.CardHistory)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("NumBadge"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.NumBadge)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("UpdateDate"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.CreationDate)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("DeliveryDate"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.DeliveryDate)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("EndValidityDate"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.EndValidityDate)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("CauseDate"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.CauseDate)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("CauseListCode"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.CauseListCode)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("ContractType"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.ContractType)
 
             ' The bad-address text appears only when NPAI is set; otherwise the object is
             ' cleared so no label shows.
             If gClient IsNot Nothing AndAlso gClient.NPAI.Value Then
-                obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("BadAddressValue"), TextObject)
-                obj.Text = FindMessage(LocalizationEnum.BadAddress)
+                textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("BadAddressValue"), TextObject)
+                textObject.Text = FindMessage(LocalizationEnum.BadAddress)
             Else
-                obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("BadAddressValue"), TextObject)
-                obj.Text = String.Empty
+                textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("BadAddressValue"), TextObject)
+                textObject.Text = String.Empty
             End If
 
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("Family"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.Family)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("FamilyName"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.Name)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("FamilyMemberStatus"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.FMemberStatus)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("FiliationBond"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.FiliationBond)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("Family"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.Family)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("FamilyName"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.Name)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("FamilyMemberStatus"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.FMemberStatus)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("FiliationBond"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.FiliationBond)
             ' With several cards allowed, NotAllCard is appended only when the history held
             ' more than 20 records. That warns that the card list is cut short.
             If gClient IsNot Nothing AndAlso gClient.CardQuantity = GGCLient.GDeclaration.ECardQuantity.OnlyOne Then
-                obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("CardQuantity"), TextObject)
-                obj.Text = FindMessage(LocalizationEnum.OneCardAllowed)
+                textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("CardQuantity"), TextObject)
+                textObject.Text = FindMessage(LocalizationEnum.OneCardAllowed)
             Else
                 Dim cardQuantityString As String = FindMessage(LocalizationEnum.SeveralCardsAllowed)
-                If mileMaxCard Then
+                If moreCardsThanListed Then
                     cardQuantityString += FindMessage(LocalizationEnum.NotAllCard)
                 End If
-                obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("CardQuantity"), TextObject)
-                obj.Text = cardQuantityString
+                textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("CardQuantity"), TextObject)
+                textObject.Text = cardQuantityString
             End If
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("MilesHistory"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.MilesAccount)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("MilesAmount"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.MilesAccountAmount)
-            obj = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("LinkedMilesCardsLabel"), TextObject)
-            obj.Text = FindMessage(LocalizationEnum.LinkedMilesCards)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("MilesHistory"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.MilesAccount)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("MilesAmount"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.MilesAccountAmount)
+            textObject = DirectCast(_b2cCustomerSheetReport.ReportDefinition.ReportObjects.Item("LinkedMilesCardsLabel"), TextObject)
+            textObject.Text = FindMessage(LocalizationEnum.LinkedMilesCards)
 
             ' Data sources are bound after every table is filled. The subreport gets its own
             ' dataset, so its CardHistory rows do not mix with the main history.
