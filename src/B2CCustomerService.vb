@@ -98,7 +98,7 @@ Partial Public Class GB2CCustomerService
             b2CCompanyId.Value = login.CompanyId
         End If
 
-        Dim b2CFamilyCodeAndCompany As GCodeAndCompany = New GCodeAndCompany()
+        Dim b2CFamilyCodeAndCompany As GCodeAndCompany
         ' When no family is selected, Nothing is passed in place of a family code and company.
         If _selectedB2CCustomerFamily IsNot Nothing Then
             b2CFamilyCodeAndCompany = New GCodeAndCompany(GBasic.GGBasic.GetCodeFromId(_selectedB2CCustomerFamily.Id).Value, GBasic.GGBasic.GetCompanyCodeFromId(_selectedB2CCustomerFamily.Id).Value)

@@ -274,18 +274,18 @@ Partial Public Class GB2CCustomerService
                         Dim rides As GSDControl.GCollectionGRideView = GSDControl.GAccessControl.CurrentAccessControl.GetRideHistory(companyId, badgeHisto.DeliveryDate.Value, badgeHisto.EndValidityDate.Value, rideFilter, True)
 
                         If rides IsNot Nothing Then
-                            For Each Ride As GSDControl.GRideView In rides
+                            For Each ride As GSDControl.GRideView In rides
                                 ' Ride rows are keyed by accessPermission.Id, the same value as
                                 ' the second column of the Permission row added above, which links
                                 ' each ride to its permission.
                                 _rideHistoryDataSet.RideHistory.Rows.Add(New Object() {accessPermission.Id,
                                                                                        FindMessage(LocalizationEnum.AccessControl),
-                                                                                       Ride.Location,
-                                                                                       Ride.RideDate,
-                                                                                       Ride.Operation,
-                                                                                       Ride.DebitCredit,
-                                                                                       Ride.Remaining,
-                                                                                       Ride.ErrorStatus})
+                                                                                       ride.Location,
+                                                                                       ride.RideDate,
+                                                                                       ride.Operation,
+                                                                                       ride.DebitCredit,
+                                                                                       ride.Remaining,
+                                                                                       ride.ErrorStatus})
                             Next
                         End If
                     End If
@@ -307,15 +307,15 @@ Partial Public Class GB2CCustomerService
                 End If
 
                 If rides IsNot Nothing Then
-                    For Each Ride As GSDControl.GRideView In rides
+                    For Each ride As GSDControl.GRideView In rides
                         _rideHistoryDataSet.RideHistory.Rows.Add(New Object() {badgeHisto.NumBadge.Value,
                                                                                FindMessage(LocalizationEnum.AccessControl),
-                                                                               Ride.Location,
-                                                                               Ride.RideDate,
-                                                                               Ride.Operation,
-                                                                               Ride.DebitCredit,
-                                                                               Ride.Remaining,
-                                                                               Ride.ErrorStatus})
+                                                                               ride.Location,
+                                                                               ride.RideDate,
+                                                                               ride.Operation,
+                                                                               ride.DebitCredit,
+                                                                               ride.Remaining,
+                                                                               ride.ErrorStatus})
                     Next
                 End If
             End If

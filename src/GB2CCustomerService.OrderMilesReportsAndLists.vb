@@ -462,9 +462,9 @@ Partial Public Class GB2CCustomerService
         Dim sortValues As New Dictionary(Of String, GDeclaration.ESortDirection)()
         ' Sort values are copied for the active grid type, taking each direction from
         ' _sortDirections by the names listed in _sortOrders.
-        For Each sortParamter As String In _sortOrders(_actualGridType)
-            sortValues(sortParamter) = _sortDirections(_actualGridType)(sortParamter)
-        Next sortParamter
+        For Each sortParameter As String In _sortOrders(_actualGridType)
+            sortValues(sortParameter) = _sortDirections(_actualGridType)(sortParameter)
+        Next sortParameter
 
         Dim parentFamily As New GCodeAndCompany
         ' The parent family is passed only under a family limitation; otherwise it is Nothing.

@@ -223,9 +223,9 @@ Partial Public Class GB2CCustomerService
                     ' management model replaces the card type label; otherwise the card type
                     ' label stays. A card with a miles owner shows the owner's label instead.
                     If String.IsNullOrEmpty(gBadgeHisto.MilesOwner_CompanyCode.Value) OrElse String.IsNullOrEmpty(gBadgeHisto.MilesOwner_Code.Value) Then
-                        Dim gModel As GBCard.GCardManagementModel = Nothing
-                        If GGlobal.MyGCard.FindManagementModel(gBadgeHisto.CompanyCode.Value, gBadgeHisto.CardType, gBadgeHisto.ContractCode.Value, gModel) Then
-                            contractType = GBasic.GGBasic.GetLabelForReport(gModel)
+                        Dim managementModel As GBCard.GCardManagementModel = Nothing
+                        If GGlobal.MyGCard.FindManagementModel(gBadgeHisto.CompanyCode.Value, gBadgeHisto.CardType, gBadgeHisto.ContractCode.Value, managementModel) Then
+                            contractType = GBasic.GGBasic.GetLabelForReport(managementModel)
                         End If
 
                     Else

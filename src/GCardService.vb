@@ -791,24 +791,24 @@ Public Class GCardService
     ''' Returns True when there is nothing to credit. It returns False only when adding the
     ''' credit fails.
     ''' </summary>
-    Private Function AddInitialMilesAmount(ByVal login As LoginView, ByVal BadgeHisto As GGCLient.GBadgeHisto) As Boolean
+    Private Function AddInitialMilesAmount(ByVal login As LoginView, ByVal badgeHisto As GGCLient.GBadgeHisto) As Boolean
         Dim result As Boolean = True
         Dim client As New GGCLient.GClient
         Dim managementModel As GBCard.GCardManagementModel = Nothing
-        If login IsNot Nothing AndAlso BadgeHisto IsNot Nothing AndAlso BadgeHisto.CardType = ECardType.HighwayCardRoadToll Then
+        If login IsNot Nothing AndAlso badgeHisto IsNot Nothing AndAlso badgeHisto.CardType = ECardType.HighwayCardRoadToll Then
             ' Only a customer with no miles history yet gets a credit, and only if a
             ' management model exists for the card's contract.
-            If GGlobal.MyGClient.FindClient(BadgeHisto.CompanyCode, BadgeHisto.Client_Code, client) AndAlso Not client.ExistAtLeastOneMileHisto AndAlso GGlobal.MyGCard.FindManagementModel(BadgeHisto.CompanyCode.Value, BadgeHisto.CardType, BadgeHisto.ContractCode.Value, managementModel) Then
+            If GGlobal.MyGClient.FindClient(badgeHisto.CompanyCode, badgeHisto.Client_Code, client) AndAlso Not client.ExistAtLeastOneMileHisto AndAlso GGlobal.MyGCard.FindManagementModel(badgeHisto.CompanyCode.Value, badgeHisto.CardType, badgeHisto.ContractCode.Value, managementModel) Then
                 ' No credit is given when a miles owner is recorded on the card.
-                If String.IsNullOrEmpty(BadgeHisto.MilesOwner_Code.Value) Then
+                If String.IsNullOrEmpty(badgeHisto.MilesOwner_Code.Value) Then
                     Dim initialAmount As Integer = managementModel.GetInitialAmount
                     ' A zero or negative initial amount adds nothing.
                     If initialAmount > 0 Then
                         With New GGCLient.GMileHisto
                             .CashDeskCode.Value = GGlobal.MyGCRMService.CashDesk.Code.Value
                             .CashDeskCompanyCode.Value = GGlobal.MyGCRMService.CashDesk.CompanyCode.Value
-                            .ClientCode.Value = BadgeHisto.Client_Code.Value
-                            .CompanyCode.Value = BadgeHisto.CompanyCode.Value
+                            .ClientCode.Value = badgeHisto.Client_Code.Value
+                            .CompanyCode.Value = badgeHisto.CompanyCode.Value
                             .Label.Value = FindMessage(LocalizationEnum.InitialMilesCreditLabel)
                             .OperationType = GGCLient.GDeclaration.EMileOperationType.Credit
                             .Quantity = initialAmount

@@ -19,7 +19,7 @@ Public Class GOrderServiceForCashDesk
 #End Region
 #Region " class members (Message) "
     Private Shared Function FindMessage(ByVal localizationNumber As LocalizationEnum) As String
-        Return MyGMessage.FindMessage(_cLocalizationDomain, CInt(localizationNumber))
+        Return MyGMessage.FindMessage(_cLocalizationDomain, localizationNumber)
     End Function
 
     ''' <summary>
@@ -130,7 +130,7 @@ Public Class GOrderServiceForCashDesk
     End Function
 
 #End Region
-#Region " behascount for gui saving setting "
+#Region " behaviour for gui saving setting "
     Public Overrides Function SaveFilters(ByVal login As LoginView, ByVal filters() As FilterView) As ValidationView
         ' With LimitsByCall set, nothing is stored but success is still reported, and
         ' RetrieveFilters returns Nothing.

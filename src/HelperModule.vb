@@ -170,15 +170,15 @@ Public Module HelperModule
         ' The list id built for the type is split again, so the lookup uses the configured company
         ' and list code, not those of the caller.
         Dim companyCode As GBString = GGBasic.GetCompanyCodeFromId(infoListItemId)
-        Dim Code As GBString = GGBasic.GetCodeFromId(infoListItemId)
+        Dim code As GBString = GGBasic.GetCodeFromId(infoListItemId)
         'the given infoListItem is not empty
-        If Not GGlobal.MyGClient.InfoListItemIsEmpty(Code) Then
+        If Not GGlobal.MyGClient.InfoListItemIsEmpty(code) Then
             'search the infoListItem in the catalog list
             'if the search returns nothing, the research is stored also
             If Not _infoListItems.ContainsKey(String.Concat(infoListType.ToString(), infoListCode.Value)) Then
                 Dim item As New GInfoListItem
                 'the search for the catalog item
-                If Not GGlobal.MyGData.FindInfoListItem(companyCode, Code, infoListCode, item) Then
+                If Not GGlobal.MyGData.FindInfoListItem(companyCode, code, infoListCode, item) Then
                     item = Nothing
                 End If
                 ' Stored only when the list code is not empty, so an empty list gives Nothing
@@ -347,18 +347,18 @@ Public Module HelperModule
         Dim family As New GFamily
 
         If GGlobal.MyGClient.FindFamily(GGBasic.GetCompanyCodeFromId(familyId), GGBasic.GetCodeFromId(familyId), family) Then
-            Dim sl As New SortedList(Of String, GMember)
+            Dim membersByClientId As New SortedList(Of String, GMember)
             Dim member As New GMember
             'retrieve members and order by the id of the client
             Dim found As Boolean = GGlobal.MyGClient.FindFirstMember(family.CompanyCode, family.Code, member)
             Do While found
-                sl.Add(GGBasic.FormatId(member.CompanyCode, member.Client_Code), member)
+                membersByClientId.Add(GGBasic.FormatId(member.CompanyCode, member.Client_Code), member)
                 ' A fresh GMember for each search result, so every entry in the sorted list holds
                 ' its own member.
                 member = New GMember
                 found = GGlobal.MyGClient.FindNextMember(member)
             Loop
-            For Each member In sl.Values
+            For Each member In membersByClientId.Values
                 Dim client As New GClient
                 ' A member whose client is not found adds no row.
                 If GGlobal.MyGClient.FindClient(member.CompanyCode, member.Client_Code, client) Then
