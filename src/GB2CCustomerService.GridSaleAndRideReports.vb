@@ -300,7 +300,7 @@ Partial Public Class GB2CCustomerService
                 _rideHistoryDataSet.Permission.Rows.Add(New Object() {badgeHisto.NumBadge.Value, badgeHisto.NumBadge.Value, badgeHisto.NumBadge.Value})
                 Dim rideFilter As New GSDControl.GRideFilter
                 rideFilter.CardSerialNumber = badgeHisto.NumBadge.Value
-                Dim rides As New GSDControl.GCollectionGRideView
+                Dim rides As GSDControl.GCollectionGRideView = Nothing
                 ' With no access control present the badge keeps its row and gets no rides.
                 If GSDControl.GAccessControl.CurrentAccessControl IsNot Nothing Then
                     rides = GSDControl.GAccessControl.CurrentAccessControl.GetRideHistory(companyId, badgeHisto.DeliveryDate.Value, badgeHisto.EndValidityDate.Value, rideFilter, True)
